@@ -2275,8 +2275,8 @@ Public Class Dashboard
         Tx = New Message(message, message.Length - 1, 0)
     End Sub
     ''' <summary>
-    ''' Maps the message size to the last index Rx uses: 37 to 36, 36 to 35, 101 to 101, 9 to 8,
-    ''' anything else to 50. offset returns that value to the caller.
+    ''' Maps the message size to the last index Rx uses: 37 to 36, 36 to 35, 102 to 101, 9 to 8,
+    ''' anything else to 50. offset, where the frame starts, comes back as it went in.
     ''' </summary>
     Public Sub NewRx(ByVal message As Byte(), ByRef offset As UInt16)
         Dim _length As UInt16
@@ -2284,7 +2284,7 @@ Public Class Dashboard
             _length = 36
         ElseIf message.Length = &H24 Then
             _length = 35
-        ElseIf message.Length = &H65 Then
+        ElseIf message.Length = &H66 Then
             _length = 101
         ElseIf message.Length > 49 Then
             _length = 50
@@ -2294,6 +2294,5 @@ Public Class Dashboard
             _length = 50
         End If
         Rx = New Message(message, _length, offset)
-        offset = _length
     End Sub
 End Class

@@ -4,12 +4,6 @@ Partial Public Class ECM_Configuration
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Text seen on the previous call for each slot while focused, indexed [index1][index2]. An
-    ''' empty string means nothing is pending.
-    ''' </summary>
-    Dim lastValue()() As String
-
-    ''' <summary>
     ''' Returns 1 in range, 0 out of range, 255 for empty or unparseable text. value is ByVal, so
     ''' the caller's text never changes. SetCFMTextBox uses this form while the box still has focus.
     ''' </summary>
