@@ -35,27 +35,27 @@ Partial Class ECM_Configuration
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents lblHoursDuration As System.Windows.Forms.Label
     Friend WithEvents lblEvery As System.Windows.Forms.Label
-    Friend WithEvents nudDuration As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudDuration As BlankNumericUpDown
     Friend WithEvents lblMinutesPeriod As System.Windows.Forms.Label
     Friend WithEvents lblRun As System.Windows.Forms.Label
-    Friend WithEvents nudPeriod As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudPeriod As BlankNumericUpDown
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents lblAutoModeFlowRate As System.Windows.Forms.Label
     Friend WithEvents lblAutoCFM As System.Windows.Forms.Label
-    Friend WithEvents nudSquareFeet As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudSquareFeet As BlankNumericUpDown
     Friend WithEvents lblMinimumCFM As System.Windows.Forms.Label
-    Friend WithEvents nudActualFreshAir As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudActualFreshAir As BlankNumericUpDown
     Friend WithEvents txtMinimumCFM As System.Windows.Forms.TextBox
     Friend WithEvents lblMaxComfort As System.Windows.Forms.Label
     Friend WithEvents lblActualFreshAir As System.Windows.Forms.Label
     Friend WithEvents lblSquareFeet As System.Windows.Forms.Label
     Friend WithEvents lblNumberOfOccupants As System.Windows.Forms.Label
     Friend WithEvents lblBuildingSize As System.Windows.Forms.Label
-    Friend WithEvents nudOccupants As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudOccupants As BlankNumericUpDown
     Friend WithEvents lblDesiredCFM As System.Windows.Forms.Label
-    Friend WithEvents nudBedroom As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudBedroom As BlankNumericUpDown
     Friend WithEvents lblFreshAir As System.Windows.Forms.Label
-    Friend WithEvents nudFreshAir As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudFreshAir As BlankNumericUpDown
     Friend WithEvents lblBedroom As System.Windows.Forms.Label
     Friend WithEvents lblFreshAirPercent As System.Windows.Forms.Label
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip

@@ -2,43 +2,43 @@ Partial Class ECM_Configuration
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents chkLockE As System.Windows.Forms.CheckBox
-    Friend WithEvents nudRequestedE As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedE As BlankNumericUpDown
     Friend WithEvents LblE As System.Windows.Forms.Label
-    Friend WithEvents nudRequestedLimitE As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedLimitE As BlankNumericUpDown
     Friend WithEvents pnlW2 As System.Windows.Forms.Panel
     Friend WithEvents chkManualW2 As System.Windows.Forms.CheckBox
     Friend WithEvents chkLockW2 As System.Windows.Forms.CheckBox
-    Friend WithEvents nudRequestedW2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedW2 As BlankNumericUpDown
     Friend WithEvents LblW2 As System.Windows.Forms.Label
-    Friend WithEvents nudRequestedLimitW2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedLimitW2 As BlankNumericUpDown
     Friend WithEvents lbl3642 As System.Windows.Forms.Label
     Friend WithEvents pnlW1 As System.Windows.Forms.Panel
     Friend WithEvents chkManualW1 As System.Windows.Forms.CheckBox
     Friend WithEvents chkLockW1 As System.Windows.Forms.CheckBox
-    Friend WithEvents nudRequestedW1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedW1 As BlankNumericUpDown
     Friend WithEvents LblW1 As System.Windows.Forms.Label
-    Friend WithEvents nudRequestedLimitW1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedLimitW1 As BlankNumericUpDown
     Friend WithEvents lbl2430 As System.Windows.Forms.Label
     Friend WithEvents pnlY2 As System.Windows.Forms.Panel
-    Friend WithEvents nudRequestedY2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedY2 As BlankNumericUpDown
     Friend WithEvents lblDefrost As System.Windows.Forms.Label
     Friend WithEvents chkManualY2 As System.Windows.Forms.CheckBox
     Friend WithEvents LblY2 As System.Windows.Forms.Label
-    Friend WithEvents nudRequestedLimitY2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedLimitY2 As BlankNumericUpDown
     Friend WithEvents lbl1218 As System.Windows.Forms.Label
     Friend WithEvents pnlY1 As System.Windows.Forms.Panel
     Friend WithEvents chkManualY1 As System.Windows.Forms.CheckBox
     Friend WithEvents chkLockY1 As System.Windows.Forms.CheckBox
-    Friend WithEvents nudRequestedY1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedY1 As BlankNumericUpDown
     Friend WithEvents LblY1 As System.Windows.Forms.Label
-    Friend WithEvents nudRequestedLimitY1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedLimitY1 As BlankNumericUpDown
     Friend WithEvents lbl4860 As System.Windows.Forms.Label
     Friend WithEvents pnlG As System.Windows.Forms.Panel
     Friend WithEvents lblAirCycleASHRAE As System.Windows.Forms.Label
     Friend WithEvents chkManualG As System.Windows.Forms.CheckBox
     Friend WithEvents chkLockG As System.Windows.Forms.CheckBox
-    Friend WithEvents nudRequestedG As System.Windows.Forms.NumericUpDown
-    Friend WithEvents nudRequestedLimitG As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRequestedG As BlankNumericUpDown
+    Friend WithEvents nudRequestedLimitG As BlankNumericUpDown
     Friend WithEvents LblG As System.Windows.Forms.Label
     Friend WithEvents lblRequestedCFM As System.Windows.Forms.Label
     Friend WithEvents lblRequestedLimit As System.Windows.Forms.Label
