@@ -1,7 +1,7 @@
 ''' <summary>
 ''' A NumericUpDown whose text can be emptied to mark a value not read yet, as the form's code
 ''' does: an empty Text stays empty until Value changes. Mono's NumericUpDown would otherwise parse
-''' the empty text at once and put the old Value back.
+''' the empty text at once and put the old Value back. A text that is set is taken as the value.
 ''' </summary>
 Public Class BlankNumericUpDown
     Inherits NumericUpDown
@@ -11,9 +11,13 @@ Public Class BlankNumericUpDown
             Return MyBase.Text
         End Get
         Set(value As String)
+            ' Only a real change of text raises TextChanged, which clears ChangingText; a flag left
+            ' set would keep the next text typed or set from being taken as the box's value.
             If value = "" Then
                 UserEdit = False
-                ChangingText = True
+                ChangingText = MyBase.Text <> ""
+            Else
+                ChangingText = False
             End If
             MyBase.Text = value
         End Set
