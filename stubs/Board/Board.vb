@@ -14,7 +14,8 @@ Module Board
 
     Dim family As Byte = 2
     Dim switchWord As Integer = &H10
-    Dim calls As Byte
+    Dim thermostat As Byte
+    Dim override As Byte
     Dim bucketSeconds As Double = 300
     ReadOnly airflow As Integer() = {600, 900, 1200, 900, 1200, 1200}
     ReadOnly limit As Integer() = {1800, 1800, 1800, 1800, 1800, 1800}
@@ -42,7 +43,7 @@ Module Board
                 Case "--port" : portPath = args(i + 1)
                 Case "--model" : family = CByte(args(i + 1)) And 3
                 Case "--switches" : switchWord = Convert.ToInt32(args(i + 1), 16)
-                Case "--calls" : calls = CallBitsOf(args(i + 1))
+                Case "--calls" : thermostat = CallBitsOf(args(i + 1))
                 Case "--bucket" : bucketSeconds = CDbl(args(i + 1))
                 Case Else : Throw New ArgumentException("unknown option " & args(i))
             End Select
@@ -62,8 +63,8 @@ Module Board
                 current += Actual()(0) * percent / 100 * (now - last).TotalMinutes
                 last = now
                 If (now - bucketStart).TotalSeconds >= bucketSeconds Then
-                    history.RemoveAt(0)
-                    history.Add(CInt(current))
+                    history.RemoveAt(47)
+                    history.Insert(0, CInt(current))
                     current = 0
                     bucketStart = now
                 End If
@@ -85,12 +86,14 @@ Module Board
     End Function
 
     ''' <summary>
-    ''' Airflow and speed of the motor: the stored airflow of the last active call in the order
-    ''' G..E (none: 0), at a speed proportional to it (full model airflow at 1800 RPM), held to that
-    ''' call's speed limit, which lowers the airflow with it.
+    ''' Airflow and speed of the motor: the stored airflow of the last active call (by the
+    ''' thermostat or the program's override) in the order G..E (none: 0), at a speed proportional
+    ''' to it (full model airflow at 1800 RPM), held to that call's speed limit, which lowers the
+    ''' airflow with it.
     ''' </summary>
     Function Actual() As Integer()
         Dim active As Integer = -1
+        Dim calls As Byte = thermostat Or override
         For i As Integer = 0 To 5
             If (calls And callBits(i)) <> 0 Then active = i
         Next
@@ -126,7 +129,7 @@ Module Board
         frame(1) = &H83
         frame(2) = &H80
         frame(3) = &H14
-        frame(4) = family Or (Not calls And &HFC)
+        frame(4) = family Or (Not (thermostat Or override) And &HFC)
         frame(5) = &HC
         For i As Integer = 0 To 5
             PutWord(frame, 6 + i * 2, airflow(i))
@@ -148,6 +151,7 @@ Module Board
         Return Sealed(frame)
     End Function
 
+    ''' <summary>The current bucket, then the 48 earlier ones, the most recent first.</summary>
     Function HistoryFrame() As Byte()
         Dim frame(101) As Byte
         frame(0) = &H1
@@ -208,7 +212,7 @@ Module Board
     Sub Take(frame As Byte())
         SyncLock settingsLock
             Dim said As New List(Of String)
-            calls = frame(4) And &HFC
+            override = frame(4) And &HFC
             For i As Integer = 0 To 5
                 If Word(frame, 5 + i * 2) <> 0 AndAlso Word(frame, 5 + i * 2) <> airflow(i) Then
                     airflow(i) = Word(frame, 5 + i * 2)
@@ -237,7 +241,7 @@ Module Board
                     autoMode = (frame(38) And &H80) <> 0
                 End If
             End If
-            Dim summary As String = "calls " & Hex(calls) & ", airflow " & String.Join("/", airflow) &
+            Dim summary As String = "override " & Hex(override) & ", airflow " & String.Join("/", airflow) &
                               ", limits " & String.Join("/", limit) & ", percent " & percent & ", blower " & blowerFlow & ", sq ft " & squareFeet &
                               ", occupants " & occupants & ", bedrooms " & bedrooms & ", period " & period & ", duration " & duration &
                               ", EAC " & eac & ", auto " & autoMode & ", EnergySaver " & energySaver & ", damper " & damperOpenPowered &

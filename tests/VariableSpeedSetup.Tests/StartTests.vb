@@ -13,7 +13,7 @@ Public Class StartTests
         End Using
     End Sub
 
-    ''' <summary>Issue 6: an emptied box stays empty until its Value is set.</summary>
+    ''' <summary>Issue 6: an emptied box stays empty until its Value is set; a text set is its value.</summary>
     <Fact>
     Public Sub EmptiedBoxStaysEmptyUntilValueIsSet()
         Using box As New BlankNumericUpDown() With {.Maximum = 2000, .Value = 500}
@@ -23,6 +23,10 @@ Public Class StartTests
             Assert.Equal("", box.Text)
             box.Value = 600
             Assert.Equal("600", box.Text)
+            box.Text = ""
+            box.Text = ""
+            box.Text = "700"
+            Assert.Equal(700D, box.Value)
         End Using
     End Sub
 End Class
