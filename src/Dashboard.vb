@@ -108,7 +108,7 @@ Public Class Dashboard
         End If
     End Sub
     ''' <summary>
-    ''' True when tempModel equals model. When both have bit &amp;H2 and switches has aux bit
+    ''' True when tempModel has the model bits (0-1) of model. When both have bit &amp;H2 and switches has aux bit
     ''' &amp;H400, the answer depends on tempAux instead: True only for a nonzero value other than
     ''' &amp;HFF. In that case it is False while switches is unknown.
     ''' </summary>
@@ -125,7 +125,7 @@ Public Class Dashboard
                     Else
                         Return False
                     End If
-                ElseIf model <> tempModel Then
+                ElseIf (model And &H3) <> (tempModel And &H3) Then
                     Return False
                 Else
                     Return True
@@ -133,7 +133,7 @@ Public Class Dashboard
             Else
                 Return False
             End If
-        ElseIf model <> tempModel Then
+        ElseIf (model And &H3) <> (tempModel And &H3) Then
             Return False
         Else
             Return True

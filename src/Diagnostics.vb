@@ -35,21 +35,19 @@ Public Class Diagnostics
                 saveText = "Cubic feet of Fresh Air 5 min totals,,,,Parameter,Value,U/M" + vbLf + vbCr _
                     + "Bucket,Value,U/M,,Air Cycle Mode," & lblAutoFixed.Text & vbLf + vbCr _
                     & 0 & "," & data(0).Trim(vbCr) & "," & Label7.Text
-                ' The first five buckets share their rows with the parameter column. If lblTotal
-                ' holds fewer than three lines, as after ClearScreen, indexing total throws and
-                ' the outer Catch skips the file write.
-                saveText &= ",,Damper State," & lblEACrelay.Text & vbLf + vbCr _
-                     & 1 & "," & data(1).Trim(vbCr) & "," & Label7.Text _
-                    & ",,Delivered Fresh Air 4hr Total," & total(0).Trim(vbCr) & "," & Label7.Text & vbLf + vbCr _
-                    & 2 & "," & data(2).Trim(vbCr) & "," & Label7.Text _
-                    & ",,Desired Fresh Air 4hr Total," & total(1).Trim(vbCr) & "," & Label7.Text & vbLf + vbCr _
-                    & 3 & "," & data(3).Trim(vbCr) & "," & Label7.Text _
-                    & ",,Delivered Total / Desired Total," & total(2).Trim(vbCr) & ",%" & vbLf + vbCr _
-                    & 4 & "," & data(4).Trim(vbCr) & "," & Label7.Text & ",,Current 5-Minute Total," & lblCFMnow.Text & "," & Label7.Text
-
-                ' If a bucket label holds fewer than 12 lines, the loop stops at the missing
-                ' index, and the rows built so far are still written.
+                ' The first five buckets share their rows with the parameter column. If a label
+                ' holds fewer lines than its rows need, as after ClearScreen, the rows stop at the
+                ' missing index, and the rows built so far are still written.
                 Try
+                    saveText &= ",,Damper State," & lblEACrelay.Text & vbLf + vbCr _
+                         & 1 & "," & data(1).Trim(vbCr) & "," & Label7.Text _
+                        & ",,Delivered Fresh Air 4hr Total," & total(0).Trim(vbCr) & "," & Label7.Text & vbLf + vbCr _
+                        & 2 & "," & data(2).Trim(vbCr) & "," & Label7.Text _
+                        & ",,Desired Fresh Air 4hr Total," & total(1).Trim(vbCr) & "," & Label7.Text & vbLf + vbCr _
+                        & 3 & "," & data(3).Trim(vbCr) & "," & Label7.Text _
+                        & ",,Delivered Total / Desired Total," & total(2).Trim(vbCr) & ",%" & vbLf + vbCr _
+                        & 4 & "," & data(4).Trim(vbCr) & "," & Label7.Text & ",,Current 5-Minute Total," & lblCFMnow.Text & "," & Label7.Text
+
                     For i = 5 To 11
                         saveText &= vbLf + vbCr & i & "," & data(i).Trim(vbCr) & "," & Label7.Text
                     Next

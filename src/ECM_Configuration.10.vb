@@ -29,8 +29,10 @@ Partial Public Class ECM_Configuration
                     ' cleared only once occupants reach the minimum again.
                     If occupancyShown = False Then
                         occupancyShown = True
+                        If Generic.Visible Then Generic.Hide()
                         Generic.Text = "Occupancy Error"
                         Generic.lblMessage.Text = "Building Department approval is" & vbLf & vbCr & "required if Occupants less than minimum."
+                        Generic.lblMessage.Visible = True
                         Generic.OKButton.Location = New System.Drawing.Point(Generic.OKButton.Location.X, Generic.lblMessage.Location.Y + Generic.lblMessage.Height + 3)
                         Generic.Width = Generic.lblMessage.Location.X + Generic.lblMessage.Width + 12
                         Generic.Height = 32 + Generic.lblMessage.Location.Y + Generic.lblMessage.Height + 3 + Generic.OKButton.Height + 12

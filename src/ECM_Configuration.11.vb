@@ -366,9 +366,8 @@ Partial Public Class ECM_Configuration
                 Result = Result & " " & nudFreshAir.Text
 
                 Result = Result & " " & nudPeriod.Text & " " & nudDuration.Text
-                ' The file name is fixed and relative to the working directory. The dialog only
-                ' confirms the save, and each save replaces the whole file.
-                My.Computer.FileSystem.WriteAllText("settings.txt", Result, False)
+                ' The file chosen in the dialog is written, and each save replaces the whole file.
+                My.Computer.FileSystem.WriteAllText(dlgSave.FileName, Result, False)
             End If
         Catch ex As Exception
             dialogBoxResult = dialogBoxResult

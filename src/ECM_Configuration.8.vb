@@ -459,7 +459,7 @@ Partial Public Class ECM_Configuration
             txtFanCFM.Text = nudRequestedG.Text   'requested fan cfm
             If Not txtFanCFM.Text = "" Then
                 If units = 3 Or units = 4 Then
-                    txtFanCFM.Text = FormatNumber(txtFanCFM.Text * 4.7195 * 0.1, 1)
+                    txtFanCFM.Text = FormatNumber(txtFanCFM.Text, 1)
                 End If
             End If
 

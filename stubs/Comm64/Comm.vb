@@ -99,6 +99,8 @@ Public Class Comm
                 Dim parts As String() = Settings.Split(","c)
                 Try
                     serial = New SerialPort(name, CInt(parts(0)), Parity.None, CInt(parts(2)), StopBits.One)
+                    ' A read that times out lets the reader end at exit; Mono cannot stop a native read.
+                    serial.ReadTimeout = 500
                     serial.Open()
                     stream = serial.BaseStream
                 Catch ex As IOException
@@ -124,7 +126,13 @@ Public Class Comm
         Dim chunk(4095) As Byte
         Try
             Do
-                Dim count As Integer = source.Read(chunk, 0, chunk.Length)
+                Dim count As Integer
+                Try
+                    count = source.Read(chunk, 0, chunk.Length)
+                Catch ex As TimeoutException
+                    If stream IsNot source Then Exit Do
+                    Continue Do
+                End Try
                 If count <= 0 OrElse stream IsNot source Then Exit Do
                 SyncLock received
                     received.AddRange(chunk.Take(count))
