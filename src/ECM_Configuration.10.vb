@@ -29,7 +29,7 @@ Partial Public Class ECM_Configuration
                     ' cleared only once occupants reach the minimum again.
                     If occupancyShown = False Then
                         occupancyShown = True
-                        If Generic.Visible Then Generic.Hide()
+                        If Generic.Visible Then Generic.Close()
                         Generic.Text = "Occupancy Error"
                         Generic.lblMessage.Text = "Building Department approval is" & vbLf & vbCr & "required if Occupants less than minimum."
                         Generic.lblMessage.Visible = True

@@ -108,7 +108,8 @@ Friend Module Connected
 
     ''' <summary>
     ''' Runs the action, answering each modal window that it opens (a file dialog, a message box or
-    ''' the Generic dialog) with the next of the given results. Returns each window's title and the
+    ''' the Generic dialog) with the next of the given results, as a user would: a disabled window
+    ''' is not answered. Returns each window's title and the
     ''' text of its visible labels.
     ''' </summary>
     Function Answering(action As Action, ParamArray results As DialogResult()) As List(Of String)
@@ -116,7 +117,7 @@ Friend Module Connected
         Dim answer As New Timer() With {.Interval = 300}
         AddHandler answer.Tick, Sub()
                                     For Each open As Form In Application.OpenForms
-                                        If open.Modal And seen.Count < results.Length Then
+                                        If open.Modal And open.Enabled And seen.Count < results.Length Then
                                             Dim text As String = open.Text
                                             For Each control As Control In open.Controls
                                                 If TypeOf control Is Label And control.Visible Then text &= "|" & control.Text
