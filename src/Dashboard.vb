@@ -108,9 +108,10 @@ Public Class Dashboard
         End If
     End Sub
     ''' <summary>
-    ''' True when tempModel has the model bits (0-1) of model. When both have bit &amp;H2 and switches has aux bit
-    ''' &amp;H400, the answer depends on tempAux instead: True only for a nonzero value other than
-    ''' &amp;HFF. In that case it is False while switches is unknown.
+    ''' True when tempModel has the model bits (0-1) of model; the thermostat call bits are not
+    ''' compared. When both have bit &amp;H2 and switches has aux bit &amp;H400, the answer depends
+    ''' on tempAux instead: True only for a nonzero value other than &amp;HFF. In that case it is
+    ''' False while switches is unknown.
     ''' </summary>
     Public Function setModel(ByVal tempModel As Byte, ByVal tempAux As Byte)
         If (model And &H2) = &H2 Then

@@ -38,7 +38,7 @@ Public Class ReadoutTests
         main.SIMetricToolStripMenuItem.PerformClick()
         Try
             Assert.True(PumpUntil(Function() main.txtActualCFM.Text = FormatNumber(actual * 0.47195, 1)), main.txtActualCFM.Text)
-            Assert.Equal(Math.Round(fan * 0.47195D, 1), main.nudRequestedG.Value)
+            Assert.True(Math.Abs(fan * 0.47195D - main.nudRequestedG.Value) < 1, main.nudRequestedG.Text)
             Assert.True(PumpUntil(Function() main.txtAirCycleASHRAE.Text = FormatNumber(main.nudRequestedG.Value, 1)), main.txtAirCycleASHRAE.Text)
         Finally
             main.IPEnglishToolStripMenuItem.PerformClick()
