@@ -1,6 +1,6 @@
 <Collection("Program")>
 Public Class StartTests
-    ''' <summary>J1: My.MyApplication shows the splash screen, then the main window with its menus and tabs.</summary>
+    ''' <summary>J1 (and J14's Exit): My.MyApplication shows the splash screen, then the main window with its menus and tabs; File > Exit ends the run.</summary>
     <Fact>
     Public Sub SplashThenMainWindow()
         Dim running As ECM_Configuration = Connected.Form()
@@ -24,7 +24,7 @@ Public Class StartTests
                                          For Each page As TabPage In main.tabSwitches.Parent.Controls
                                              seen.Add(page.Text)
                                          Next
-                                         main.Close()
+                                         main.ExitToolStripMenuItem.PerformClick()
                                      End If
                                  End Sub
         watcher.Start()
