@@ -575,8 +575,8 @@ Public Class Dashboard
                 calculation = requestedSquareFeet / 100 + 7.5 * requestedOccupants
             End If
             ' The cap is max row-0 speed × requestedPercent / 100: max 1200 at 50 percent caps at
-            ' 600. With percent 0 the cap is 0, so minimumAirflow becomes 0.
-            If calculation > (getMaxSpeed(0) * requestedPercent) / 100 Then
+            ' 600. With percent 0 there is no cap.
+            If requestedPercent <> 0 And calculation > (getMaxSpeed(0) * requestedPercent) / 100 Then
                 result = (getMaxSpeed(0) * requestedPercent) / 100
                 minimumAirflow = CDbl(result)
 
@@ -781,14 +781,14 @@ Public Class Dashboard
     End Function
     'finds min squarefeet for a cfm given requestedoccupants/bedrooms and percent	
     Public Function calculateSquareFeet()
-        Dim squareFeet As UInt16
+        Dim squareFeet As UInt32
         If requestedBedroom = &H0 Or requestedPercent = 0 Then
             squareFeet = requestedSquareFeet
         Else
             If 7.5 * (requestedBedroom + 1) + 0.5 > minimumAirflow * (requestedPercent / 100) Then
                 squareFeet = requestedSquareFeet
             Else
-                squareFeet = CUShort(minimumAirflow * (requestedPercent / 100) - (7.5 * (requestedBedroom + 1)))
+                squareFeet = CUInt((minimumAirflow * (requestedPercent / 100) - (7.5 * (requestedBedroom + 1))) * 100)
             End If
             If squareFeet > getMaxSquareFeet() Then
                 squareFeet = getMaxSquareFeet()
@@ -859,7 +859,7 @@ Public Class Dashboard
         Else
             calculation = (value / 100) + 7.5 * requestedOccupants
         End If
-        If calculation > (getMaxSpeed(0) * requestedPercent) / 100 Then
+        If requestedPercent <> 0 And calculation > (getMaxSpeed(0) * requestedPercent) / 100 Then
             minimumAirflow = (getMaxSpeed(0) * requestedPercent) / 100
         ElseIf calculation <= 1 Then
             Return ""

@@ -32,33 +32,33 @@ Public Class Diagnostics
                 curData2 = lblFourHour24.Text.Split(vbLf)
                 curData3 = lblFourHour36.Text.Split(vbLf)
                 total = lblTotal.Text.Split(vbLf)
-                saveText = "Cubic feet of Fresh Air 5 min totals,,,,Parameter,Value,U/M" + vbLf + vbCr _
-                    + "Bucket,Value,U/M,,Air Cycle Mode," & lblAutoFixed.Text & vbLf + vbCr _
+                saveText = "Cubic feet of Fresh Air 5 min totals,,,,Parameter,Value,U/M" + vbCrLf _
+                    + "Bucket,Value,U/M,,Air Cycle Mode," & lblAutoFixed.Text & vbCrLf _
                     & 0 & "," & data(0).Trim(vbCr) & "," & Label7.Text
                 ' The first five buckets share their rows with the parameter column. If a label
                 ' holds fewer lines than its rows need, as after ClearScreen, the rows stop at the
                 ' missing index, and the rows built so far are still written.
                 Try
-                    saveText &= ",,Damper State," & lblEACrelay.Text & vbLf + vbCr _
+                    saveText &= ",,Damper State," & lblEACrelay.Text & vbCrLf _
                          & 1 & "," & data(1).Trim(vbCr) & "," & Label7.Text _
-                        & ",,Delivered Fresh Air 4hr Total," & total(0).Trim(vbCr) & "," & Label7.Text & vbLf + vbCr _
+                        & ",,Delivered Fresh Air 4hr Total," & total(0).Trim(vbCr) & "," & Label7.Text & vbCrLf _
                         & 2 & "," & data(2).Trim(vbCr) & "," & Label7.Text _
-                        & ",,Desired Fresh Air 4hr Total," & total(1).Trim(vbCr) & "," & Label7.Text & vbLf + vbCr _
+                        & ",,Desired Fresh Air 4hr Total," & total(1).Trim(vbCr) & "," & Label7.Text & vbCrLf _
                         & 3 & "," & data(3).Trim(vbCr) & "," & Label7.Text _
-                        & ",,Delivered Total / Desired Total," & total(2).Trim(vbCr) & ",%" & vbLf + vbCr _
+                        & ",,Delivered Total / Desired Total," & total(2).Trim(vbCr) & ",%" & vbCrLf _
                         & 4 & "," & data(4).Trim(vbCr) & "," & Label7.Text & ",,Current 5-Minute Total," & lblCFMnow.Text & "," & Label7.Text
 
                     For i = 5 To 11
-                        saveText &= vbLf + vbCr & i & "," & data(i).Trim(vbCr) & "," & Label7.Text
+                        saveText &= vbCrLf & i & "," & data(i).Trim(vbCr) & "," & Label7.Text
                     Next
                     For i = 0 To 11
-                        saveText &= vbLf + vbCr & i + 12 & "," & curData1(i).Trim(vbCr) & "," & Label7.Text
+                        saveText &= vbCrLf & i + 12 & "," & curData1(i).Trim(vbCr) & "," & Label7.Text
                     Next
                     For i = 0 To 11
-                        saveText &= vbLf + vbCr & i + 24 & "," & curData2(i).Trim(vbCr) & "," & Label7.Text
+                        saveText &= vbCrLf & i + 24 & "," & curData2(i).Trim(vbCr) & "," & Label7.Text
                     Next
                     For i = 0 To 11
-                        saveText &= vbLf + vbCr & i + 36 & "," & curData3(i).Trim(vbCr) & "," & Label7.Text
+                        saveText &= vbCrLf & i + 36 & "," & curData3(i).Trim(vbCr) & "," & Label7.Text
                     Next
                 Catch ex As Exception
 
@@ -69,7 +69,7 @@ Public Class Diagnostics
 
             End If
         Catch ex As Exception
-
+            MsgBox("The data could not be saved." & vbCrLf & ex.Message, MsgBoxStyle.Critical, Title:="ASHRAE 62.2 Monitor")
         End Try
     End Sub
 

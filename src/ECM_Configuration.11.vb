@@ -186,8 +186,8 @@ Partial Public Class ECM_Configuration
                     End If
                 End If
                 nudActualFreshAir.Minimum = nudActualFreshAir.Minimum / 0.47195
-                ' The air-cycle box is enabled exactly when lblDisabled is visible.
-                txtAirCycleASHRAE.Enabled = lblDisabled.Visible
+                ' The air-cycle box is enabled exactly when lblDisabled is hidden.
+                txtAirCycleASHRAE.Enabled = Not lblDisabled.Visible
 
                 nudRequestedG.DecimalPlaces = 0
                 nudRequestedY1.DecimalPlaces = 0
@@ -307,7 +307,7 @@ Partial Public Class ECM_Configuration
                     End If
                 End If
                 nudActualFreshAir.Maximum = nudActualFreshAir.Maximum * 4.7195 * 0.1
-                txtAirCycleASHRAE.Enabled = lblDisabled.Visible
+                txtAirCycleASHRAE.Enabled = Not lblDisabled.Visible
 
                 nudRequestedG.Increment = nudRequestedG.Increment * 4.7195 * 0.1
                 nudRequestedY1.Increment = nudRequestedY1.Increment * 4.7195 * 0.1
@@ -327,7 +327,7 @@ Partial Public Class ECM_Configuration
 
     Private Sub SaveCurrentConfigurationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveCurrentConfigurationToolStripMenuItem.Click
         Dim dialogBoxResult As DialogResult
-        ' Any exception ends the save with no message. The file is written only if every step
+        ' Any exception ends the save with a message. The file is written only if every step
         ' before WriteAllText succeeds.
         Try
             dialogBoxResult = dlgSave.ShowDialog()
@@ -370,7 +370,7 @@ Partial Public Class ECM_Configuration
                 My.Computer.FileSystem.WriteAllText(dlgSave.FileName, Result, False)
             End If
         Catch ex As Exception
-            dialogBoxResult = dialogBoxResult
+            MsgBox("ERROR. The configuration could not be saved." & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Save Configuration")
         End Try
     End Sub
 

@@ -21,20 +21,20 @@ Partial Public Class ECM_Configuration
             ' 17 period, 18 duration.
             words = file.Split(CType(" ", Char()))                      'data values are loaded into a string.
             ' Indices up to 17 are written into settings and up to 18 are read from words, so a
-            ' file needs at least 19 fields. A shorter file throws IndexOutOfRangeException, and
-            ' nothing in this handler catches it.
+            ' file needs at least 19 fields. A shorter file, or a field that is not a number, is
+            ' reported as a damaged file; fields set before the failing one stay set.
             ReDim settings(words.Length - 2)                            'Final value redundant is excluded.
 
             Try
-                ' Reads the first character of the text, not words(0); Convert.ToByte of a Char
-                ' gives its character code, so "3" gives 51. Any failure is ignored and loading
-                ' goes on with the port unchanged.
-                Comm1.CommPort = Convert.ToByte(file(0))                'connect to configuration tool port
+                ' Field 0 is the saved port number. Any failure is ignored and loading goes on with
+                ' the port unchanged.
+                Comm1.CommPort = Convert.ToByte(words(0))                'connect to configuration tool port
             Catch ex As Exception
             End Try
-            ' Convert.ToByte throws on a non-numeric field or one outside 0 to 255, and no Try
-            ' covers this call, so such a file stops the load here. A False result is treated as a
-            ' mismatch: fields 3 to 14 are not loaded and only the message is shown.
+            ' Convert.ToByte throws on a non-numeric field or one outside 0 to 255, and such a file
+            ' is reported as damaged. A False result is treated as a mismatch: nothing is loaded
+            ' and only the message is shown.
+            Try
             corrupt_file_memmo = window.setModel(Convert.ToByte(words(1)), Convert.ToByte(words(2))) 'sets properties and model number
             If Not corrupt_file_memmo Then                                                           'if model and data attached are not the same the program wont honor script. ' error check
                 ' Builds the model name only for the message. Field 1 = 255 means no name;
@@ -69,6 +69,7 @@ Partial Public Class ECM_Configuration
                         "not match the unit you are configuring. Please" & vbNewLine & _
                         "select a different data file or manually change the" & vbNewLine & _
                         "settings.", MsgBoxStyle.Critical, "Model Number")
+                Exit Sub
             Else
                 For entry = 0 To 5
                     ' window.setRequestedSpeed receives the raw file numbers; only the displayed
@@ -107,8 +108,7 @@ Partial Public Class ECM_Configuration
 
             End If
 
-            ' This runs after the model check whether it passed or not, so the fresh-air and cycle
-            ' fields are filled even when the error message was shown.
+            ' Reached only when the model check passed.
             If units = 3 Or units = 4 Then
                 settings(15) = words(15) * 4.7195 * 0.1
             Else
@@ -128,6 +128,10 @@ Partial Public Class ECM_Configuration
 
             nudPeriod.Text = words(17)
             nudDuration.Text = words(18)
+            Catch ex As Exception
+                MsgBox("ERROR. The data file you selected cannot be" & vbNewLine & _
+                        "loaded. It is damaged or is not a data file.", MsgBoxStyle.Critical, "Data File")
+            End Try
         End If
     End Sub
 

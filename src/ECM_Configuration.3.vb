@@ -403,10 +403,9 @@ Partial Public Class ECM_Configuration
                                             Else
                                                 ' wrongComm is also raised by the checksum and
                                                 ' short-message paths and reset only by a valid
-                                                ' reply. The scan restarts only when it equals
-                                                ' exactly 7.
+                                                ' reply. The scan restarts once it reaches 7.
                                                 wrongComm = wrongComm + 1
-                                                If wrongComm = 7 Then
+                                                If wrongComm >= 7 Then
                                                     foundComm = False
                                                 End If
                                             End If

@@ -116,10 +116,8 @@ Partial Public Class ECM_Configuration
     Private Sub LeftGood()
         Me.lblVB.ForeColor = Color.Green
         Me.lblVB.Text = "Yes"
-        ' VB reads this as (A = B) = False, so the image is swapped only when its horizontal
-        ' resolution differs from picHorizontal_Right's; an image with the same resolution is left
-        ' in place.
-        If Me.picLeft.Image.HorizontalResolution = Me.picHorizontal_Right.Image.HorizontalResolution = False Then
+        ' The image is swapped only when another image is shown.
+        If Me.picLeft.Image IsNot Me.picHorizontal_Right.Image Then
             Me.picLeft.Image = picHorizontal_Right.Image
         End If
     End Sub
@@ -131,9 +129,8 @@ Partial Public Class ECM_Configuration
     Private Sub RightGood()
         Me.lblSCB.ForeColor = Color.Green
         Me.lblSCB.Text = "Yes"
-        ' Same rule as LeftGood: picRight is replaced only when its horizontal resolution differs
-        ' from picVertical_Down's.
-        If Me.picRight.Image.HorizontalResolution = Me.picVertical_Down.Image.HorizontalResolution = False Then
+        ' Same rule as LeftGood: picRight is replaced only when another image is shown.
+        If Me.picRight.Image IsNot Me.picVertical_Down.Image Then
             Me.picRight.Image = picVertical_Down.Image
         End If
     End Sub
@@ -286,11 +283,11 @@ Partial Public Class ECM_Configuration
                     value = value
                 End If
             Else
-                ' When half of Y2 is below the spinner minimum, G is pinned to that minimum. Here
-                ' only units = 0 sends the raw value; every other unit, including 2, is divided.
+                ' When half of Y2 is below the spinner minimum, G is pinned to that minimum. As
+                ' above, units 0 and 2 send the raw value and the others are divided.
                 Me.nudRequestedG.Value = nudRequestedG.Minimum
                 Try
-                    If units = 0 Then
+                    If units = 0 Or units = 2 Then
                         Call window.setRequestedSpeed(0, 0, Convert.ToDouble(Me.nudRequestedG.Value))
                     Else
                         Call window.setRequestedSpeed(0, 0, Convert.ToDouble(Me.nudRequestedG.Value) / 0.47195)
@@ -330,7 +327,7 @@ Partial Public Class ECM_Configuration
             Else
                 Me.nudRequestedY1.Value = nudRequestedY1.Minimum
                 Try
-                    If units = 0 Then
+                    If units = 0 Or units = 2 Then
                         Call window.setRequestedSpeed(0, 1, Convert.ToDouble(Me.nudRequestedY1.Value))
                     Else
                         Call window.setRequestedSpeed(0, 1, Convert.ToDouble(Me.nudRequestedY1.Value) / 0.47195)
@@ -368,7 +365,7 @@ Partial Public Class ECM_Configuration
             Else
                 Me.nudRequestedW1.Value = nudRequestedW1.Minimum
                 Try
-                    If units = 0 Then
+                    If units = 0 Or units = 2 Then
                         Call window.setRequestedSpeed(0, 3, Convert.ToDouble(Me.nudRequestedW1.Value))
                     Else
                         Call window.setRequestedSpeed(0, 3, Convert.ToDouble(Me.nudRequestedW1.Value) / 0.47195)

@@ -102,9 +102,9 @@ Partial Public Class ECM_Configuration
                             End If
                         Else
                             ' Later steps use the floor from here, so W1 is derived from minimum.
-                            ' Y2 is still sent at its displayed value, not at minimum.
+                            ' Y2 is still sent at its displayed value, not at minimum, in CFM.
                             temp = minimum
-                            window.setRequestedSpeed(0, 2, CDbl(nudRequestedY2.Value))
+                            window.setRequestedSpeed(0, 2, If(units = 3 Or units = 4, tempMetric, CDbl(nudRequestedY2.Value)))
                         End If
 
                     End If

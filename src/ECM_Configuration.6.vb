@@ -469,8 +469,8 @@ Partial Public Class ECM_Configuration
         ' Bits above the low two drive the ASHRAE highlight. 4 to 247 turn it orange; 248 and up,
         ' or 0 to 3, leave it transparent.
         If test >= 248 Then
-
             pnlAirCycleASHRAE.BackColor = Color.Transparent
+            lblAirCycleASHRAE.BackColor = Color.Transparent
         ElseIf test > 3 Then
             pnlAirCycleASHRAE.BackColor = Color.Orange
             lblAirCycleASHRAE.BackColor = Color.Orange

@@ -56,7 +56,7 @@ Partial Public Class ECM_Configuration
             ' Imperial readings are shown in cubic metres per minute, using 0.0283168 m³ per ft³
             ' and two decimals: 1000 CFM shows as 28.32.
             _tempText2 = FormatNumber(_tempText2 * 0.0283168, 2)
-            ' With two or more lines, the first two lines of the total are converted and the third
+            ' With two or more lines, the first two lines of the total are converted and a third
             ' is kept as it is. With a single line the total stays in CFM.
             Splitstring1 = _tempText1.Split(ControlChars.Lf)
             If Splitstring1.Length > 1 Then
@@ -68,7 +68,7 @@ Partial Public Class ECM_Configuration
                 Splitstring(1) = ControlChars.NewLine
                 Splitstring(2) = FormatNumber(Splitstring1(1).Trim(ControlChars.Cr) * 0.0283168, 2)
                 Splitstring(3) = ControlChars.NewLine
-                Splitstring(4) = Splitstring1(2)
+                If Splitstring1.Length > 2 Then Splitstring(4) = Splitstring1(2)
                 _tempText1 = String.Concat(Splitstring) 'rejoin string
             End If
             ' Each history column is split on Lf with Cr trimmed and must hold at least 12 numeric
@@ -542,7 +542,7 @@ Partial Public Class ECM_Configuration
             'occupants
             If IPEnglishToolStripMenuItem.Checked = True Then      'ENGLISH-FRESH AIR
                 If nudOccupants.Focused = False Then
-                    _value = window.getRequestedOccupants(nudOccupants.Text, txtMinimumCFM.Text, lastfocus, 12, lblMax.Text)
+                    _value = window.getRequestedOccupants(nudOccupants.Text, txtMinimumCFM.Text, lastfocus, 16, lblMax.Text)
                     If Not txtMinimumCFM.Text = "" Then
                         txtMinimumCFM.Text = FormatNumber(txtMinimumCFM.Text, 0)
                         nudActualFreshAir.Minimum = txtMinimumCFM.Text
@@ -851,7 +851,7 @@ Partial Public Class ECM_Configuration
             End If
             ' lblDisabled is also set by the switch read later in this pass, so enabling the box
             ' here follows the previous pass's Air Cycle state.
-            txtAirCycleASHRAE.Enabled = lblDisabled.Visible
+            txtAirCycleASHRAE.Enabled = Not lblDisabled.Visible
         Catch ex As Exception
             tempText = tempText
         End Try

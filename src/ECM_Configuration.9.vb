@@ -288,7 +288,7 @@ Partial Public Class ECM_Configuration
                         If temp2 = 0 Then
                             output = output Or 1
                         ElseIf temp2 = 1 Then
-                            window.getRequestedSpeed(index1, index2, temp, lastfocus, index1 * 6 + index2)
+                            output = window.getRequestedSpeed(index1, index2, temp, lastfocus, index1 * 6 + index2)
                         Else
                             output = output Or 2
                             window.getRequestedSpeed(index1, index2, temp, lastfocus, 26)
@@ -338,8 +338,9 @@ Partial Public Class ECM_Configuration
 
             End If
         Catch ex As Exception
-            ' Any exception ends processing. The bits set before it are still returned.
-            temp2 = temp2
+            ' Any exception ends processing and, as for unreadable text, sets bit 2. The bits set
+            ' before it are still returned.
+            output = output Or 2
         End Try
         Return output
 

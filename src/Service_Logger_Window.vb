@@ -18,7 +18,7 @@ Public Class Service_Logger_Window
     Private Sub btnStartLogger_Click(sender As System.Object, e As System.EventArgs) Handles btnStartLogger.Click
         Dim servicelog As String
 
-        servicelog = "Time,Actual Airflow,Fresh Air Delivered,Fresh Air Desired,Fan flow,Lo Cool flow,Hi Cool flow,Lo Heat flow,Hi Heat flow,Emergency flow,Fan speed,Lo Cool speed,Hi Cool Speed,Lo Heat speed,Hi Heat speed,Emergency speed,Fan check,Lo Cool check,Lo Heat check,Hi Heat check,Emergency check,Fresh Air Desired,Fresh Air Percentage,Fixed/Auto" & vbCr
+        servicelog = "Time,Actual Airflow,Fresh Air Delivered,Fresh Air Desired,Fan flow,Lo Cool flow,Hi Cool flow,Lo Heat flow,Hi Heat flow,Emergency flow,Fan speed,Lo Cool speed,Hi Cool Speed,Lo Heat speed,Hi Heat speed,Emergency speed,Fan check,Lo Cool check,Lo Heat check,Hi Heat check,Emergency check,Fresh Air Desired,Fresh Air Percentage,Fixed/Auto" & vbLf
 
         Try
             Dim logger As DialogResult = dlgServiceLogger.ShowDialog
@@ -33,7 +33,9 @@ Public Class Service_Logger_Window
                 Exit Sub
             End If
         Catch ex As Exception
-            serviceLogger = serviceLogger
+            ' A file that cannot be written leaves the logger stopped.
+            MsgBox("The Service Logger file could not be written." & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Service Logger")
+            Exit Sub
         End Try
 
         ' Delays the first tick to the next whole five-second mark, e.g. at 12.300 s: 5000 -
@@ -116,7 +118,7 @@ Public Class Service_Logger_Window
             backup &= log
             My.Computer.FileSystem.WriteAllText(serviceLogger, backup, True)
             backup = ""
-        Catch ex As System.IO.IOException
+        Catch ex As Exception
             backup = backup
         End Try
     End Sub

@@ -1100,7 +1100,7 @@ Public Class Watch
         Try
             success = telemetry.setRequestedOccupants(Math.Round(value))
         Catch ex As Exception
-            telemetry.getRequestedOccupants(success)
+            success = False
         End Try
 
         Return success
@@ -1245,7 +1245,7 @@ Public Class Watch
             ' Math.Round.
             success = telemetry.setRequestedSquareFeet(value)
         Catch ex As Exception
-            success = telemetry.getRequestedSquarefeet
+            success = False
         End Try
 
         Return success
@@ -1403,7 +1403,7 @@ Public Class Watch
         Try
             success = telemetry.setRequestedNeededAirflow(value)
         Catch ex As Exception
-            success = telemetry.getRequestedNeededAirflow
+            success = False
         End Try
 
         Return success
@@ -1505,7 +1505,7 @@ Public Class Watch
         Try
             success = telemetry.setRequestedPercent(Math.Round(value))
         Catch ex As Exception
-            success = telemetry.getRequestedPercent
+            success = False
         End Try
 
         Return success
@@ -1519,7 +1519,7 @@ Public Class Watch
         Try
             success = telemetry.setRequestedMenusOpen(Math.Round(value))
         Catch ex As Exception
-            success = telemetry.getRequestedMenusOpen
+            success = False
         End Try
 
         Return success

@@ -1,6 +1,6 @@
 <Collection("Program")>
 Public Class DiagnosticsTests
-    ''' <summary>J15: the Fresh Air Monitor fills its 4-hour table and totals from the board's history, and Save writes the CSV.</summary>
+    ''' <summary>J15: the Fresh Air Monitor fills its 4-hour table and totals from the board's history, and Save writes the CSV in CR LF lines or names why it could not.</summary>
     <Fact>
     Public Sub FreshAirMonitor()
         Dim main As ECM_Configuration = Connected.Form()
@@ -12,10 +12,12 @@ Public Class DiagnosticsTests
             Dim file As String = NewFile(".csv")
             monitor.dlgDiagnostics.FileName = file
             Answering(Sub() monitor.btnPrint.PerformClick(), DialogResult.OK)
-            Dim rows As String() = IO.File.ReadAllText(file).Split(vbLf)
-            Assert.True(rows.Length >= 50, CStr(rows.Length))
-            Assert.StartsWith(vbCr & "0," & monitor.lblFourHour0.Text.Split(vbLf)(0).Trim(vbCr) & ",", rows(2))
-            Assert.StartsWith(vbCr & "47,", rows(49))
+            Dim rows As String() = IO.File.ReadAllLines(file)
+            Assert.Equal(50, rows.Length)
+            Assert.StartsWith("0," & monitor.lblFourHour0.Text.Split(vbLf)(0).Trim(vbCr) & ",", rows(2))
+            Assert.StartsWith("47,", rows(49))
+            monitor.dlgDiagnostics.FileName = IO.Path.Combine(NewFile(""), "monitor.csv")
+            Assert.Equal("ASHRAE 62.2 Monitor", Answering(Sub() monitor.btnPrint.PerformClick(), DialogResult.OK, DialogResult.OK)(1))
         Finally
             monitor.Close()
         End Try
@@ -57,27 +59,31 @@ Public Class DiagnosticsTests
     End Sub
 
     ''' <summary>
-    ''' J17: Start writes the header and a row every 5 s, with as many fields in SI as in IP (issue
-    ''' 11, 4); closing while logging asks first; Stop stops.
+    ''' J17: Start writes the header and a row every 5 s, each ending its line, with as many fields
+    ''' in SI as in IP (issue 11, 4); a file that cannot be written is named and nothing starts;
+    ''' closing while logging asks first; Stop stops.
     ''' </summary>
     <Fact>
     Public Sub ServiceLogger()
         Dim main As ECM_Configuration = Connected.Form()
         Dim logger As Service_Logger_Window = My.MyProject.Forms.Service_Logger_Window
         main.ServiceLoggerToolStripMenuItem.PerformClick()
+        logger.dlgServiceLogger.FileName = IO.Path.Combine(NewFile(""), "log.csv")
+        Assert.Equal("Service Logger", Answering(Sub() logger.btnStartLogger.PerformClick(), DialogResult.OK, DialogResult.OK)(1))
+        Assert.Equal("Stopped", logger.lblLogging.Text)
         Dim file As String = NewFile(".csv")
         logger.dlgServiceLogger.FileName = file
         Answering(Sub() logger.btnStartLogger.PerformClick(), DialogResult.OK)
-        Dim header As Integer = IO.File.ReadAllText(file).Split(vbCr)(0).Split(","c).Length
+        Dim header As Integer = IO.File.ReadAllText(file).Split(vbLf)(0).Split(","c).Length
         Assert.Equal(24, header)
-        Assert.True(PumpUntil(Function() IO.File.ReadAllText(file).Split(vbLf).Length = 2, 7))
+        Assert.True(PumpUntil(Function() IO.File.ReadAllText(file).Split(vbLf).Length = 3, 7))
         main.SIMetricToolStripMenuItem.PerformClick()
         Try
-            Assert.True(PumpUntil(Function() IO.File.ReadAllText(file).Split(vbLf).Length = 3, 7))
+            Assert.True(PumpUntil(Function() IO.File.ReadAllText(file).Split(vbLf).Length = 4, 7))
         Finally
             main.IPEnglishToolStripMenuItem.PerformClick()
         End Try
-        Dim rows As String() = IO.File.ReadAllText(file).Split(vbCr)(1).Split(vbLf)
+        Dim rows As String() = IO.File.ReadAllText(file).Split(vbLf).Skip(1).ToArray()
         For i As Integer = 0 To 1
             Assert.Equal(header, rows(i).TrimEnd(","c).Split(","c).Length)
         Next

@@ -81,6 +81,17 @@ Public Class SettingsTests
         Assert.True(BoardTook("sq ft 2000, occupants 4,"))
     End Sub
 
+    ''' <summary>Issue 17: with no percent yet the minimum airflow is not capped to 0, and the square feet worked back from it with a percent come out in square feet.</summary>
+    <Fact>
+    Public Sub MinimumAirflowAndSquareFeetRules()
+        Dim rules As New Dashboard()
+        rules.setRequestedBedroom(3)
+        rules.calculateMininumAirflowFromSquareFeetWithoutPercent(10000)
+        Assert.Equal(129.5, CDbl(rules.getMinimumAirflow()))
+        rules.setRequestedPercent(50)
+        Assert.Equal(3500, CInt(rules.calculateSquareFeet()))
+    End Sub
+
     ''' <summary>Issue 10: the Occupancy Error opens over a shown Motor Status window, and the program goes on.</summary>
     <Fact>
     Public Sub OccupancyErrorOverMotorStatus()

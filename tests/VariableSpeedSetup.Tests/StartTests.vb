@@ -56,6 +56,7 @@ Public Class StartTests
         End Try
         Assert.True(PumpUntil(Function() main.txtActualCFM.Text <> "" And main.lblVersionNumber.Text = "3.10"))
         Assert.False(main.lblErrorMessage.Visible)
+        Assert.True(main.picLeft.Image Is main.picHorizontal_Right.Image And main.picRight.Image Is main.picVertical_Down.Image)
     End Sub
 
     ''' <summary>J19: frames whose check bytes fail are not shown as readings; the readout goes to Unknown.</summary>
