@@ -7,13 +7,9 @@ Public NotInheritable Class Auto_Mode
 
     Private Sub Auto_Mode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim ApplicationTitle As String
-        ' Title comes from the assembly title attribute. In Visual Basic a Nothing string also
-        ' compares equal to "", so a missing title takes the fallback too.
         If My.Application.Info.Title <> "" Then
             ApplicationTitle = My.Application.Info.Title
         Else
-            ' GetFileNameWithoutExtension drops everything after the last dot, so an assembly
-            ' named "Variable.Speed" would give "Variable".
             ApplicationTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
         End If
     
@@ -69,8 +65,6 @@ Public NotInheritable Class Auto_Mode
     End Sub
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' A form shown with ShowDialog is only hidden by Close and must be disposed by its caller.
-        ' A form shown with Show is disposed here.
         Me.Close()
     End Sub
     

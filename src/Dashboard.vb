@@ -559,7 +559,7 @@ Public Class Dashboard
         Return bedrooms
     End Function
     'calculates square feet from bedroom options
-    Public Function calculateMininumAirflowFromBedroom(ByVal value As UInt16, ByRef result As String)
+    Public Function calculateMinimumAirflowFromBedroom(ByVal value As UInt16, ByRef result As String)
         Dim pass As Byte = &H0
         Dim calculation As Double
         If requestedSquareFeet = &H0 Then
@@ -707,7 +707,7 @@ Public Class Dashboard
         Return occupants
     End Function
     'calculates square feet from occupant options
-    Public Function calculateMininumAirflowFromOccupants(ByVal value As UInt16, ByRef result As String)
+    Public Function calculateMinimumAirflowFromOccupants(ByVal value As UInt16, ByRef result As String)
         Dim pass As Byte = &H0
         Dim calculation As Double
         If requestedSquareFeet = &H0 Then
@@ -819,7 +819,7 @@ Public Class Dashboard
         Return squareFeet
     End Function
     'calculates square feet from square feet options
-    Public Function calculateMininumAirflowFromSquareFeet(ByVal value As UInt32)
+    Public Function calculateMinimumAirflowFromSquareFeet(ByVal value As UInt32)
         Dim pass As Byte = &H0
         Dim calculation As Double
         If requestedPercent = &H0 Then
@@ -847,7 +847,7 @@ Public Class Dashboard
         Return pass
     End Function
     'calculates square feet from square feet options
-    Public Function calculateMininumAirflowFromSquareFeetWithoutPercent(ByVal value As UInt16)
+    Public Function calculateMinimumAirflowFromSquareFeetWithoutPercent(ByVal value As UInt16)
         Dim pass As Byte = &H0
         Dim calculation As Double
         If requestedOccupants = &H0 Then

@@ -15,13 +15,13 @@ Partial Public Class ECM_Configuration
     ''' Polls the controller once and refreshes the main form, the Motor Status form (Generic) and
     ''' the Fresh Air Monitor (Diagnostics). Controls that have focus are sent only after their text
     ''' stays unchanged for one poll, so a value being typed is not written half-finished. Flags
-    ''' from every step are Or-combined into re5ult, which selects the final indication. Sections
+    ''' from every step are Or-combined into result, which selects the final indication. Sections
     ''' are wrapped in separate Try blocks, so an exception skips only the rest of its own section.
     ''' </summary>
     Private Sub getActuals(ByVal noExtras As Boolean)
-        Dim _text1, _text2, _text3, _text4 As String
-        Dim _tempText1 As String = ""
-        Dim _tempText2 As String = ""
+        Dim fourHour0, fourHour12, fourHour24, fourHour36 As String
+        Dim total As String = ""
+        Dim cfmNow As String = ""
         Dim _value As Byte
         Dim _index As Byte
         Dim tempText, tempText2 As String
@@ -47,21 +47,21 @@ Partial Public Class ECM_Configuration
             window.setRequestedMenusOpen(254)  'else if the diagnostic page is closed then maintain closed
         End If
 
-        _text1 = "" : _text2 = "" : _text3 = "" : _text4 = "" 'defines a temporary string to build the fourhourcfm
+        fourHour0 = "" : fourHour12 = "" : fourHour24 = "" : fourHour36 = "" 'defines a temporary string to build the fourhourcfm
 
-        window.getFourHour(Diagnostics.lblEACrelay.Text, _tempText2, _text1, _text2, _text3, _text4, _tempText1, Diagnostics.lblAutoFixed.Text)
+        window.getFourHour(Diagnostics.lblEACrelay.Text, cfmNow, fourHour0, fourHour12, fourHour24, fourHour36, total, Diagnostics.lblAutoFixed.Text)
 
         If SIMetricToolStripMenuItem.Checked = True Then
             ReDim Splitstring1(12) : ReDim Splitstring2(12) : ReDim Splitstring3(12) : ReDim Splitstring4(12)
             ' Imperial readings are shown in cubic metres per minute, using 0.0283168 m³ per ft³
             ' and two decimals: 1000 CFM shows as 28.32.
-            _tempText2 = FormatNumber(_tempText2 * 0.0283168, 2)
+            cfmNow = FormatNumber(cfmNow * 0.0283168, 2)
             ' With two or more lines, the first two lines of the total are converted and a third
             ' is kept as it is. With a single line the total stays in CFM.
-            Splitstring1 = _tempText1.Split(ControlChars.Lf)
+            Splitstring1 = total.Split(ControlChars.Lf)
             If Splitstring1.Length > 1 Then
                 If Not Splitstring1(1).Trim(ControlChars.Cr) = 9120 Then
-                    _tempText2 = _tempText2
+                    cfmNow = cfmNow
                 End If
                 ReDim Splitstring(4)
                 Splitstring(0) = FormatNumber(Splitstring1(0).Trim(ControlChars.Cr) * 0.0283168, 2)
@@ -69,16 +69,16 @@ Partial Public Class ECM_Configuration
                 Splitstring(2) = FormatNumber(Splitstring1(1).Trim(ControlChars.Cr) * 0.0283168, 2)
                 Splitstring(3) = ControlChars.NewLine
                 If Splitstring1.Length > 2 Then Splitstring(4) = Splitstring1(2)
-                _tempText1 = String.Concat(Splitstring) 'rejoin string
+                total = String.Concat(Splitstring) 'rejoin string
             End If
             ' Each history column is split on Lf with Cr trimmed and must hold at least 12 numeric
             ' lines; lines past the twelfth are dropped. A shorter or non-numeric column throws.
             ' The catch then leaves that column and the ones after it in CFM, while earlier
             ' columns are already converted.
-            Splitstring1 = _text1.Split(ControlChars.Lf)
-            Splitstring2 = _text2.Split(ControlChars.Lf)
-            Splitstring3 = _text3.Split(ControlChars.Lf)
-            Splitstring4 = _text4.Split(ControlChars.Lf)
+            Splitstring1 = fourHour0.Split(ControlChars.Lf)
+            Splitstring2 = fourHour12.Split(ControlChars.Lf)
+            Splitstring3 = fourHour24.Split(ControlChars.Lf)
+            Splitstring4 = fourHour36.Split(ControlChars.Lf)
             Try
 
                 tempText = ""
@@ -88,45 +88,45 @@ Partial Public Class ECM_Configuration
                     End If
                     tempText = tempText & FormatNumber(Splitstring1(_index).Trim(ControlChars.Cr) * 0.0283168, 2) & ControlChars.NewLine
                 Next
-                _text1 = tempText
+                fourHour0 = tempText
 
                 tempText = ""
                 For _index = 0 To 11
                     tempText = tempText & FormatNumber(Splitstring2(_index).Trim(ControlChars.Cr) * 0.0283168, 2) & ControlChars.NewLine
                 Next
-                _text2 = tempText
+                fourHour12 = tempText
 
                 tempText = ""
                 For _index = 0 To 11
                     tempText = tempText & FormatNumber(Splitstring3(_index).Trim(ControlChars.Cr) * 0.0283168, 2) & ControlChars.NewLine
                 Next
-                _text3 = tempText
+                fourHour24 = tempText
 
                 tempText = ""
                 For _index = 0 To 11
                     tempText = tempText & FormatNumber(Splitstring4(_index).Trim(ControlChars.Cr) * 0.0283168, 2) & ControlChars.NewLine
                 Next
-                _text4 = tempText
+                fourHour36 = tempText
             Catch ex As Exception
                 _index = _index
             End Try
         End If
 
         ' These labels are written on every pass, whether or not the conversion above completed.
-        Diagnostics.lblCFMnow.Text = _tempText2
-        Diagnostics.lblFourHour0.Text = _text1
-        Diagnostics.lblFourHour12.Text = _text2
-        Diagnostics.lblFourHour24.Text = _text3
-        Diagnostics.lblFourHour36.Text = _text4
-        Diagnostics.lblTotal.Text = _tempText1
+        Diagnostics.lblCFMnow.Text = cfmNow
+        Diagnostics.lblFourHour0.Text = fourHour0
+        Diagnostics.lblFourHour12.Text = fourHour12
+        Diagnostics.lblFourHour24.Text = fourHour24
+        Diagnostics.lblFourHour36.Text = fourHour36
+        Diagnostics.lblTotal.Text = total
 
 
         Try
-            ' re5ult starts at 0 on every pass and collects flags 1, 2 and 4 from each step with
+            ' result starts at 0 on every pass and collects flags 1, 2 and 4 from each step with
             ' Or. No step clears a bit within the pass.
-            re5ult = 0
+            result = 0
             If rdoASHRAE.Focused = False And rdoFixedMode.Focused = False Then
-                re5ult = re5ult Or window.getRequestedASHRAE(rdoFixedMode.Checked, rdoASHRAE.Checked, lastfocus, 20)
+                result = result Or window.getRequestedASHRAE(rdoFixedMode.Checked, rdoASHRAE.Checked, lastfocus, 20)
                 ' Clearing the slot while unfocused means the first focused poll afterwards always
                 ' stores rather than sends.
                 lastValue(0)(10) = ""
@@ -138,7 +138,7 @@ Partial Public Class ECM_Configuration
                 ' with its own lastValue slot.
                 lastfocus = 20
                 If (lastValue(0)(10) = "0" And rdoASHRAE.Checked = False) Or (lastValue(0)(10) = "1" And rdoASHRAE.Checked = True) Then
-                    re5ult = re5ult Or window.getRequestedASHRAE(rdoFixedMode.Checked, rdoASHRAE.Checked, lastfocus, 20)
+                    result = result Or window.getRequestedASHRAE(rdoFixedMode.Checked, rdoASHRAE.Checked, lastfocus, 20)
                     lastValue(0)(10) = ""
                 Else
                     If rdoASHRAE.Checked Then
@@ -165,9 +165,9 @@ Partial Public Class ECM_Configuration
                 End If
             End If
             ' This test is repeated after each step and fires only on an exact 2 or 4. Because
-            ' re5ult is Or-combined, once bit 1 is set (giving 3, 5 or 7) no later step can record
+            ' result is Or-combined, once bit 1 is set (giving 3, 5 or 7) no later step can record
             ' a cause. Once causeOfError leaves 255, the first recorded step is kept.
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 0  'record the first point of failure
                 End If
@@ -177,12 +177,12 @@ Partial Public Class ECM_Configuration
 
             'EAC
             If chkEAC.Focused = False Then
-                re5ult = re5ult Or window.getRequestedEAC(chkEAC.CheckState, chkEAC.Checked, lastfocus, 21)
+                result = result Or window.getRequestedEAC(chkEAC.CheckState, chkEAC.Checked, lastfocus, 21)
                 lastValue(1)(10) = ""    'empty last focus
             Else
                 lastfocus = 21
                 If (lastValue(1)(10) = "0" And chkEAC.CheckState = CheckState.Unchecked) Or (lastValue(1)(10) = "1" And chkEAC.CheckState = CheckState.Checked) Or (lastValue(1)(10) = "2" And chkEAC.CheckState = CheckState.Indeterminate) Then
-                    re5ult = re5ult Or window.getRequestedEAC(chkEAC.CheckState, chkEAC.Checked, lastfocus, 21)
+                    result = result Or window.getRequestedEAC(chkEAC.CheckState, chkEAC.Checked, lastfocus, 21)
                     lastValue(1)(10) = ""    'empty last focus
                 Else
                     ' CheckState is stored as its integer (0, 1 or 2) and compared as a string on
@@ -196,7 +196,7 @@ Partial Public Class ECM_Configuration
 
             'energy savings and performance
             If rdoMaxComfort.Focused = False And rdoEnergySaver.Focused = False Then
-                ' This call is not Or-ed into re5ult, so it never changes the status or
+                ' This call is not Or-ed into result, so it never changes the status or
                 ' causeOfError. Cause 1 can therefore only reflect the EAC request.
                 window.getRequestedPerformance(rdoMaxComfort.Checked, rdoEnergySaver.Checked, lastfocus, 22)
                 lastValue(0)(11) = ""    'empty last focus
@@ -215,7 +215,7 @@ Partial Public Class ECM_Configuration
                 End If
             End If
 
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 1  'record the first point of failure
                 End If
@@ -224,37 +224,37 @@ Partial Public Class ECM_Configuration
             ' Cause codes follow the order of the steps: 2 G, 3 Y1, 4 W1, 5 W2. E has no check of
             ' its own, so its failure is recorded as 6 together with the Y2 speed block. Index 2
             ' is skipped here because Y2 is handled below as a speed.
-            re5ult = re5ult Or SetCFMTextBox(nudRequestedG, chkLockG.Checked, 0, 0)
-            If re5ult = 2 Or re5ult = 4 Then
+            result = result Or SetCFMTextBox(nudRequestedG, chkLockG.Checked, 0, 0)
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 2  'record the first point of failure
                 End If
-            ElseIf re5ult = 0 Then
-                re5ult = re5ult
+            ElseIf result = 0 Then
+                result = result
             End If
 
-            re5ult = re5ult Or SetCFMTextBox(nudRequestedY1, chkLockY1.Checked, 0, 1)
-            If re5ult = 2 Or re5ult = 4 Then
+            result = result Or SetCFMTextBox(nudRequestedY1, chkLockY1.Checked, 0, 1)
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 3  'record the first point of failure
                 End If
             End If
 
-            re5ult = re5ult Or SetCFMTextBox(nudRequestedW1, chkLockW1.Checked, 0, 3)
-            If re5ult = 2 Or re5ult = 4 Then
+            result = result Or SetCFMTextBox(nudRequestedW1, chkLockW1.Checked, 0, 3)
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 4  'record the first point of failure
                 End If
             End If
 
-            re5ult = re5ult Or SetCFMTextBox(nudRequestedW2, chkLockW2.Checked, 0, 4)
-            If re5ult = 2 Or re5ult = 4 Then
+            result = result Or SetCFMTextBox(nudRequestedW2, chkLockW2.Checked, 0, 4)
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 5  'record the first point of failure
                 End If
             End If
 
-            re5ult = re5ult Or SetCFMTextBox(nudRequestedE, chkLockE.Checked, 0, 5)
+            result = result Or SetCFMTextBox(nudRequestedE, chkLockE.Checked, 0, 5)
 
             'rpm
             master = True
@@ -268,12 +268,12 @@ Partial Public Class ECM_Configuration
                         ' other value sets bit 2 and reads with code 26 instead.
                         _value = notOutsideCFMref(nudRequestedY2.Text, 3)
                         If _value = 0 Then
-                            re5ult = re5ult Or 1
+                            result = result Or 1
                             window.getRequestedSpeed(0, 2, nudRequestedY2.Text, lastfocus, 3)
                         ElseIf _value = 1 Then
-                            re5ult = re5ult Or window.getRequestedSpeed(0, 2, nudRequestedY2.Text, lastfocus, 3) 'still allow RPM value to be shown in RPM textbox
+                            result = result Or window.getRequestedSpeed(0, 2, nudRequestedY2.Text, lastfocus, 3) 'still allow RPM value to be shown in RPM textbox
                         Else
-                            re5ult = re5ult Or 2
+                            result = result Or 2
                             window.getRequestedSpeed(0, 2, nudRequestedY2.Text, lastfocus, 26)       'look at actuals (from word xx)
                         End If
                         lastValue(0)(2) = ""    'empty last focus
@@ -281,7 +281,7 @@ Partial Public Class ECM_Configuration
                         lastfocus = 2
                         _value = notOutsideCFMref(nudRequestedY2.Text, 0)
                         If _value = 0 Then
-                            re5ult = re5ult Or 1
+                            result = result Or 1
                             ' Focused with a result of 0: nothing is sent this pass. VerifyTimer
                             ' is armed with slot 2 and the typed text instead.
                             VerifyTimer.Enabled = True
@@ -289,13 +289,13 @@ Partial Public Class ECM_Configuration
                             verifyValue = nudRequestedY2.Text
                         ElseIf _value = 1 Then
                             If lastValue(0)(2) = nudRequestedY2.Text Then
-                                re5ult = re5ult Or window.getRequestedSpeed(0, 2, nudRequestedY2.Text, lastfocus, 3) 'still allow RPM value to be shown in RPM textbox
+                                result = result Or window.getRequestedSpeed(0, 2, nudRequestedY2.Text, lastfocus, 3) 'still allow RPM value to be shown in RPM textbox
                                 lastValue(0)(2) = ""    'empty last focus
                             Else
                                 lastValue(0)(2) = nudRequestedY2.Text
                             End If
                         Else
-                            re5ult = re5ult Or 2
+                            result = result Or 2
                             If lastValue(0)(2) = nudRequestedY2.Text Then
                                 ' When the stored text matches, it is swapped for the marker
                                 ' "XXX". This pass sends nothing, and the next poll cannot match
@@ -321,12 +321,12 @@ Partial Public Class ECM_Configuration
 
                         _value = notOutsideCFMref(nudRequestedY2.Text, 3)
                         If _value = 0 Then
-                            re5ult = re5ult Or 1
+                            result = result Or 1
                             window.getRequestedSpeed(0, 2, tempText, lastfocus, 2)
                         ElseIf _value = 1 Then
-                            re5ult = re5ult Or window.getRequestedSpeed(0, 2, tempText, lastfocus, 2) 'still allow RPM value to be shown in RPM textbox
+                            result = result Or window.getRequestedSpeed(0, 2, tempText, lastfocus, 2) 'still allow RPM value to be shown in RPM textbox
                         Else
-                            re5ult = re5ult Or 2
+                            result = result Or 2
                             window.getRequestedSpeed(0, 2, tempText, lastfocus, 26)       'look at actuals (from word xx)
                         End If
                         If Not tempText = "" Then
@@ -348,19 +348,19 @@ Partial Public Class ECM_Configuration
                         End If
 
                         If _value = 0 Then
-                            re5ult = re5ult Or 1
+                            result = result Or 1
                             VerifyTimer.Enabled = True
                             verifyIndex = 2
                             verifyValue = nudRequestedY2.Text
                         ElseIf _value = 1 Then
                             If lastValue(0)(2) = nudRequestedY2.Text Then
-                                re5ult = re5ult Or window.getRequestedSpeed(0, 2, tempText, lastfocus, 2) 'still allow RPM value to be shown in RPM textbox
+                                result = result Or window.getRequestedSpeed(0, 2, tempText, lastfocus, 2) 'still allow RPM value to be shown in RPM textbox
                                 lastValue(0)(2) = ""    'empty last focus
                             Else
                                 lastValue(0)(2) = nudRequestedY2.Text
                             End If
                         Else
-                            re5ult = re5ult Or 2
+                            result = result Or 2
                             If lastValue(0)(2) = nudRequestedY2.Text Then
                                 lastValue(0)(2) = "XXX"
                             Else
@@ -378,55 +378,55 @@ Partial Public Class ECM_Configuration
             master = False
 
             'limits
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 6  'record the first point of failure
                 End If
             End If
-            re5ult = re5ult Or SetRPMTextBox(nudRequestedLimitG, 1, 0)
+            result = result Or SetRPMTextBox(nudRequestedLimitG, 1, 0)
 
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 7  'record the first point of failure
                 End If
             End If
-            re5ult = re5ult Or SetRPMTextBox(nudRequestedLimitY1, 1, 1)
+            result = result Or SetRPMTextBox(nudRequestedLimitY1, 1, 1)
 
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 8  'record the first point of failure
                 End If
             End If
-            re5ult = re5ult Or SetRPMTextBox(nudRequestedLimitY2, 1, 2)
+            result = result Or SetRPMTextBox(nudRequestedLimitY2, 1, 2)
 
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 9  'record the first point of failure
                 End If
             End If
-            re5ult = re5ult Or SetRPMTextBox(nudRequestedLimitW1, 1, 3)
+            result = result Or SetRPMTextBox(nudRequestedLimitW1, 1, 3)
 
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 10  'record the first point of failure
                 End If
             End If
-            re5ult = re5ult Or SetRPMTextBox(nudRequestedLimitW2, 1, 4)
+            result = result Or SetRPMTextBox(nudRequestedLimitW2, 1, 4)
 
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 11  'record the first point of failure
                 End If
             End If
-            re5ult = re5ult Or SetRPMTextBox(nudRequestedLimitE, 1, 5)
+            result = result Or SetRPMTextBox(nudRequestedLimitE, 1, 5)
 
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 12  'record the first point of failure
                 End If
             End If
         Catch ex As Exception
-            re5ult = re5ult
+            result = result
         End Try
 
         Try
@@ -435,7 +435,7 @@ Partial Public Class ECM_Configuration
                 tempText = tempText * 4.7195 * 0.1
             End If
         Catch ex As Exception
-            re5ult = re5ult
+            result = result
         End Try
 
         Try
@@ -444,7 +444,7 @@ Partial Public Class ECM_Configuration
                 tempText = tempText * 4.7195 * 0.1
             End If
         Catch ex As Exception
-            re5ult = re5ult
+            result = result
         End Try
         Try
             txtActualCFM.Text = window.getActualAirflow()         'actual airflow
@@ -464,7 +464,7 @@ Partial Public Class ECM_Configuration
             End If
 
             ' Actual speed is shown as read in both unit systems.
-            txtActualSpeed.Text = window.getActualActualSpeed() 'actual speed
+            txtActualSpeed.Text = window.getActualSpeed() 'actual speed
 
         Catch ex As Exception
             tempText = tempText
@@ -483,7 +483,7 @@ Partial Public Class ECM_Configuration
                         ' minimum.
                         nudActualFreshAir.Minimum = txtMinimumCFM.Text
                     End If
-                    re5ult = re5ult Or _value
+                    result = result Or _value
                     lastValue(0)(6) = ""    'empty last focus
                 Else
                     lastfocus = 12
@@ -493,7 +493,7 @@ Partial Public Class ECM_Configuration
                             txtMinimumCFM.Text = FormatNumber(txtMinimumCFM.Text, 0)
                             nudActualFreshAir.Minimum = txtMinimumCFM.Text
                         End If
-                        re5ult = re5ult Or _value
+                        result = result Or _value
                         lastValue(0)(6) = ""    'empty last focus
                     Else
                         lastValue(0)(6) = nudBedroom.Text
@@ -508,7 +508,7 @@ Partial Public Class ECM_Configuration
                 End If
 
                 If nudBedroom.Focused = False Then
-                    re5ult = re5ult Or window.getRequestedBedroom(nudBedroom.Text, tempText, lastfocus, 12, lblMax.Text)
+                    result = result Or window.getRequestedBedroom(nudBedroom.Text, tempText, lastfocus, 12, lblMax.Text)
                     If Not tempText = "" Then
                         ' The minimum is rounded to whole CFM before converting back, so the
                         ' metric box moves in steps of about 0.47 L/s. For example, 50.0 L/s
@@ -521,7 +521,7 @@ Partial Public Class ECM_Configuration
                 Else
                     lastfocus = 12
                     If lastValue(0)(6) = nudBedroom.Text Then
-                        re5ult = re5ult Or window.getRequestedBedroom(nudBedroom.Text, tempText, lastfocus, 12, lblMax.Text)
+                        result = result Or window.getRequestedBedroom(nudBedroom.Text, tempText, lastfocus, 12, lblMax.Text)
                         lastValue(0)(6) = ""    'empty last focus
                         If Not tempText = "" Then
                             txtMinimumCFM.Text = FormatNumber(tempText, 0) * 4.7195 * 0.1
@@ -533,7 +533,7 @@ Partial Public Class ECM_Configuration
                     End If
                 End If
             End If
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 13  'record the first point of failure
                 End If
@@ -547,7 +547,7 @@ Partial Public Class ECM_Configuration
                         txtMinimumCFM.Text = FormatNumber(txtMinimumCFM.Text, 0)
                         nudActualFreshAir.Minimum = txtMinimumCFM.Text
                     End If
-                    re5ult = re5ult Or _value
+                    result = result Or _value
                     lastValue(0)(8) = ""    'empty last focus
                 Else
                     lastfocus = 16
@@ -557,7 +557,7 @@ Partial Public Class ECM_Configuration
                             txtMinimumCFM.Text = FormatNumber(txtMinimumCFM.Text, 0)
                             nudActualFreshAir.Minimum = txtMinimumCFM.Text
                         End If
-                        re5ult = re5ult Or _value
+                        result = result Or _value
                         lastValue(0)(8) = ""    'empty last focus
                     Else
                         lastValue(0)(8) = nudOccupants.Text
@@ -577,7 +577,7 @@ Partial Public Class ECM_Configuration
                         txtMinimumCFM.Text = FormatNumber(txtMinimumCFM.Text, 1)
                         nudActualFreshAir.Minimum = txtMinimumCFM.Text
                     End If
-                    re5ult = re5ult Or _value
+                    result = result Or _value
                     lastValue(0)(8) = ""    'empty last focus
                 Else
                     lastfocus = 16
@@ -588,14 +588,14 @@ Partial Public Class ECM_Configuration
                             txtMinimumCFM.Text = FormatNumber(txtMinimumCFM.Text, 1)
                             nudActualFreshAir.Minimum = txtMinimumCFM.Text
                         End If
-                        re5ult = re5ult Or _value
+                        result = result Or _value
                         lastValue(0)(8) = ""    'empty last focus
                     Else
                         lastValue(0)(8) = nudOccupants.Text
                     End If
                 End If
             End If
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 14  'record the first point of failure
                 End If
@@ -610,15 +610,15 @@ Partial Public Class ECM_Configuration
                 If nudActualFreshAir.Focused = False Then
                     _value = notOutsideVentilation(nudActualFreshAir.Text, 0)
                     If _value = 0 Then
-                        re5ult = re5ult Or 1
+                        result = result Or 1
                         window.getRequestedNeededAirflow(nudActualFreshAir.Text, lastfocus, 14, lblMax.Text)
                     ElseIf _value = 1 Then
-                        re5ult = re5ult Or window.getRequestedNeededAirflow(nudActualFreshAir.Text, lastfocus, 14, lblMax.Text)
+                        result = result Or window.getRequestedNeededAirflow(nudActualFreshAir.Text, lastfocus, 14, lblMax.Text)
                     Else
-                        re5ult = re5ult Or window.getRequestedNeededAirflow(nudActualFreshAir.Text, lastfocus, 26, lblMax.Text)
-                        ' This tests the accumulated re5ult, so an error flag from any earlier
+                        result = result Or window.getRequestedNeededAirflow(nudActualFreshAir.Text, lastfocus, 26, lblMax.Text)
+                        ' This tests the accumulated result, so an error flag from any earlier
                         ' step also arms VerifyTimer here.
-                        If Not re5ult = 0 Then
+                        If Not result = 0 Then
                             VerifyTimer.Enabled = True
                             verifyIndex = 14
                             verifyValue = nudActualFreshAir.Text
@@ -636,7 +636,7 @@ Partial Public Class ECM_Configuration
                         verifyValue = nudActualFreshAir.Text
                     ElseIf _value = 1 Then
                         If lastValue(1)(6) = nudActualFreshAir.Text Then
-                            re5ult = re5ult Or window.getRequestedNeededAirflow(nudActualFreshAir.Text, lastfocus, 14, lblMax.Text) 'still allow value to be shown in Actualfresh air  textbox
+                            result = result Or window.getRequestedNeededAirflow(nudActualFreshAir.Text, lastfocus, 14, lblMax.Text) 'still allow value to be shown in Actualfresh air  textbox
                             lastValue(1)(6) = ""    'empty last focus
                         Else
                             lastValue(1)(6) = nudActualFreshAir.Text
@@ -645,7 +645,7 @@ Partial Public Class ECM_Configuration
                         If lastValue(1)(6) = nudActualFreshAir.Text Then
                             lastValue(1)(6) = "XXX"
                         Else
-                            re5ult = re5ult Or window.getRequestedNeededAirflow(nudActualFreshAir.Text, lastfocus, 26, lblMax.Text)      'look at actuals (from word xx)
+                            result = result Or window.getRequestedNeededAirflow(nudActualFreshAir.Text, lastfocus, 26, lblMax.Text)      'look at actuals (from word xx)
                         End If
                     End If
                 End If
@@ -659,12 +659,12 @@ Partial Public Class ECM_Configuration
                         tempText = ""
                     End If
                     If _value = 0 Then
-                        re5ult = re5ult Or 1
+                        result = result Or 1
                         window.getRequestedNeededAirflow(tempText, lastfocus, 14, lblMax.Text)
                     ElseIf _value = 1 Then
-                        re5ult = re5ult Or window.getRequestedNeededAirflow(tempText, lastfocus, 14, lblMax.Text) 'still allow value to be shown in textbox
+                        result = result Or window.getRequestedNeededAirflow(tempText, lastfocus, 14, lblMax.Text) 'still allow value to be shown in textbox
                     Else
-                        re5ult = re5ult Or window.getRequestedNeededAirflow(tempText, lastfocus, 26, lblMax.Text)      'look at actuals (from word xx)
+                        result = result Or window.getRequestedNeededAirflow(tempText, lastfocus, 26, lblMax.Text)      'look at actuals (from word xx)
                         ' Out of range and unfocused: the box is rewritten from the converted
                         ' value, so it shows the same figure in L/s again.
                         If Not tempText = "" Then
@@ -682,13 +682,13 @@ Partial Public Class ECM_Configuration
                     End If
 
                     If _value = 0 Then
-                        re5ult = re5ult Or 1
+                        result = result Or 1
                         VerifyTimer.Enabled = True
                         verifyIndex = 14
                         verifyValue = nudActualFreshAir.Text
                     ElseIf _value = 1 Then
                         If lastValue(1)(6) = nudActualFreshAir.Text Then
-                            re5ult = re5ult Or window.getRequestedNeededAirflow(tempText, lastfocus, 14, lblMax.Text)  'still allow value to be shown in textbox
+                            result = result Or window.getRequestedNeededAirflow(tempText, lastfocus, 14, lblMax.Text)  'still allow value to be shown in textbox
                             lastValue(1)(6) = ""    'empty last focus
                         Else
                             lastValue(1)(6) = nudActualFreshAir.Text
@@ -697,12 +697,12 @@ Partial Public Class ECM_Configuration
                         If lastValue(1)(6) = nudActualFreshAir.Text Then
                             lastValue(1)(6) = "XXX"
                         Else
-                            re5ult = re5ult Or window.getRequestedNeededAirflow(tempText, lastfocus, 26, lblMax.Text)      'look at actuals (from word xx)
+                            result = result Or window.getRequestedNeededAirflow(tempText, lastfocus, 26, lblMax.Text)      'look at actuals (from word xx)
                         End If
                     End If
                 End If
             End If
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 15  'record the first point of failure
                 End If
@@ -716,7 +716,7 @@ Partial Public Class ECM_Configuration
                         txtMinimumCFM.Text = FormatNumber(txtMinimumCFM.Text, 0)  'numbers treat differently than just straight number
                         nudActualFreshAir.Minimum = txtMinimumCFM.Text
                     End If
-                    re5ult = re5ult Or _value
+                    result = result Or _value
                     lastValue(0)(7) = ""    'empty last focus
                 Else
                     lastfocus = 13
@@ -726,7 +726,7 @@ Partial Public Class ECM_Configuration
                             txtMinimumCFM.Text = FormatNumber(txtMinimumCFM.Text, 0)  'numbers treat differently than just straight number
                             nudActualFreshAir.Minimum = txtMinimumCFM.Text
                         End If
-                        re5ult = re5ult Or _value
+                        result = result Or _value
                         lastValue(0)(7) = ""    'empty last focus
                     Else
                         lastValue(0)(7) = nudSquareFeet.Text
@@ -748,7 +748,7 @@ Partial Public Class ECM_Configuration
                     tempText2 = ""
                 End If
                 If nudSquareFeet.Focused = False Then
-                    re5ult = re5ult Or window.getRequestedSquareFeet(tempText2, tempText, lastfocus, 13, lblMax.Text)
+                    result = result Or window.getRequestedSquareFeet(tempText2, tempText, lastfocus, 13, lblMax.Text)
                     If Not tempText = "" Then
                         txtMinimumCFM.Text = FormatNumber(tempText, 0) * 4.7195 * 0.1
                         txtMinimumCFM.Text = FormatNumber(txtMinimumCFM.Text, 1)
@@ -761,7 +761,7 @@ Partial Public Class ECM_Configuration
                 Else
                     lastfocus = 13
                     If lastValue(0)(7) = nudSquareFeet.Text Then
-                        re5ult = re5ult Or window.getRequestedSquareFeet(tempText2, tempText, lastfocus, 13, lblMax.Text)
+                        result = result Or window.getRequestedSquareFeet(tempText2, tempText, lastfocus, 13, lblMax.Text)
                         lastValue(0)(7) = ""    'empty last focus
                         If Not tempText = "" Then
                             nudActualFreshAir.Minimum = txtMinimumCFM.Text
@@ -771,7 +771,7 @@ Partial Public Class ECM_Configuration
                     End If
                 End If
             End If
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 16  'record the first point of failure
                 End If
@@ -781,13 +781,13 @@ Partial Public Class ECM_Configuration
             If IPEnglishToolStripMenuItem.Checked = True Then
                 If nudFreshAir.Focused = False Then
                     _value = window.getRequestedPercent(nudFreshAir.Text, nudActualFreshAir.Text, lastfocus, 15)
-                    re5ult = re5ult Or _value
+                    result = result Or _value
                     lastValue(1)(7) = ""    'empty last focus
                 Else
                     lastfocus = 15
                     If lastValue(1)(7) = nudFreshAir.Text Then
                         _value = window.getRequestedPercent(nudFreshAir.Text, nudActualFreshAir.Text, lastfocus, 15)
-                        re5ult = re5ult Or _value
+                        result = result Or _value
                         lastValue(1)(7) = ""    'empty last focus
                     Else
                         lastValue(1)(7) = nudFreshAir.Text
@@ -802,7 +802,7 @@ Partial Public Class ECM_Configuration
                 End If
 
                 If nudFreshAir.Focused = False Then
-                    re5ult = re5ult Or window.getRequestedPercent(nudFreshAir.Text, tempText, lastfocus, 15)
+                    result = result Or window.getRequestedPercent(nudFreshAir.Text, tempText, lastfocus, 15)
                     If Not tempText = "" Then
                         ' The value is rewritten only when the round trip differs by more than 0.1
                         ' L/s, so conversion rounding does not keep changing the text. For
@@ -816,7 +816,7 @@ Partial Public Class ECM_Configuration
                 Else
                     lastfocus = 15
                     If lastValue(1)(7) = nudFreshAir.Text Then
-                        re5ult = re5ult Or window.getRequestedPercent(nudFreshAir.Text, tempText, lastfocus, 15)
+                        result = result Or window.getRequestedPercent(nudFreshAir.Text, tempText, lastfocus, 15)
                         lastValue(1)(7) = ""    'empty last focus
                         If Not tempText = "" Then
                             nudActualFreshAir.Text = tempText * 4.7195 * 0.1
@@ -826,7 +826,7 @@ Partial Public Class ECM_Configuration
                     End If
                 End If
             End If
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 17  'record the first point of failure
                 End If
@@ -870,7 +870,7 @@ Partial Public Class ECM_Configuration
                         End If
                     End If
                 End If
-                If re5ult = 2 Or re5ult = 4 Then
+                If result = 2 Or result = 4 Then
                     If causeOfError = 255 Then
                         causeOfError = 18  'record the first point of failure
                     End If
@@ -881,7 +881,7 @@ Partial Public Class ECM_Configuration
             ' Period and duration are sent as typed in both unit systems, with no conversion.
             If nudPeriod.Focused = False Then
                 _value = window.getRequestedPeriod(nudPeriod.Text, lastfocus, 18)
-                re5ult = re5ult Or _value
+                result = result Or _value
                 lastValue(0)(9) = ""    'empty last focus
             Else
                 lastfocus = 18
@@ -889,13 +889,13 @@ Partial Public Class ECM_Configuration
                 ' poll.
                 If lastValue(0)(9) = nudPeriod.Text Then
                     _value = window.getRequestedPeriod(nudPeriod.Text, lastfocus, 18)
-                    re5ult = re5ult Or _value
+                    result = result Or _value
                     lastValue(0)(9) = ""    'empty last focus
                 Else
                     lastValue(0)(9) = nudPeriod.Text
                 End If
             End If
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 19  'record the first point of failure
                 End If
@@ -903,7 +903,7 @@ Partial Public Class ECM_Configuration
 
             If nudDuration.Focused = False Then
                 _value = window.getRequestedDuration(nudDuration.Text, lastfocus, 19)
-                re5ult = re5ult Or _value
+                result = result Or _value
                 lastValue(1)(9) = ""    'empty last focus
             Else
                 lastfocus = 19
@@ -911,13 +911,13 @@ Partial Public Class ECM_Configuration
                 ' previous poll.
                 If lastValue(1)(9) = nudDuration.Text Then
                     _value = window.getRequestedDuration(nudDuration.Text, lastfocus, 19)
-                    re5ult = re5ult Or _value
+                    result = result Or _value
                     lastValue(1)(9) = ""    'empty last focus
                 Else
                     lastValue(1)(9) = nudDuration.Text
                 End If
             End If
-            If re5ult = 2 Or re5ult = 4 Then
+            If result = 2 Or result = 4 Then
                 If causeOfError = 255 Then
                     causeOfError = 20  'record the first point of failure
                 End If
@@ -1068,21 +1068,21 @@ Partial Public Class ECM_Configuration
         End Try
 
         Try
-            ' causeOfError survives only when the whole pass ends with re5ult exactly 2. A pass
+            ' causeOfError survives only when the whole pass ends with result exactly 2. A pass
             ' ending in 4, 3, 6 or any other value resets it to 255, even if a cause was recorded
             ' earlier in the pass.
-            If Not re5ult = 2 Then
+            If Not result = 2 Then
                 causeOfError = 255  'no communication error
             End If
 
             ' Bit 1 outranks bit 2, so a pass ending in 3 calls everythingNo rather than
             ' everythingWait. Only a pass with no flag at all calls everythingDefault.
-            If re5ult = 0 Then
+            If result = 0 Then
                 everythingDefault()
                 timeOut = 255
-            ElseIf (re5ult And 1) = 1 Then  'if there were no change in focus then place the error into the object and do not do anything 
+            ElseIf (result And 1) = 1 Then  'if there were no change in focus then place the error into the object and do not do anything 
                 everythingNo()
-            ElseIf (re5ult And 2) = 2 Then
+            ElseIf (result And 2) = 2 Then
                 everythingWait()
                 ' timeOut is set to 0 only from the idle value 255. Consecutive bit-2 passes
                 ' therefore keep the value already reached instead of restarting it on every poll.
@@ -1095,8 +1095,8 @@ Partial Public Class ECM_Configuration
                 timeOut = 255   'it broke on something that it should do this before
             End If
 
-            If (re5ult And 4) = 4 Then
-                re5ult = re5ult
+            If (result And 4) = 4 Then
+                result = result
             End If
 
             tempText = nudSquareFeet.Text

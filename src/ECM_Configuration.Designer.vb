@@ -41,7 +41,7 @@ Partial Class ECM_Configuration
         Me.Help_Menus_FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Help_Menus_OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DiagnosticsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Help_Menus_File_Diagnostics_MotorStatusToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Help_Menus_ServiceLoggerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TabsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -586,16 +586,16 @@ Partial Class ECM_Configuration
         '
         'DiagnosticsToolStripMenuItem
         '
-        Me.DiagnosticsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem, Me.Help_Menus_File_Diagnostics_MotorStatusToolStripMenuItem, Me.Help_Menus_ServiceLoggerToolStripMenuItem})
+        Me.DiagnosticsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem, Me.Help_Menus_File_Diagnostics_MotorStatusToolStripMenuItem, Me.Help_Menus_ServiceLoggerToolStripMenuItem})
         Me.DiagnosticsToolStripMenuItem.Name = "DiagnosticsToolStripMenuItem"
         Me.DiagnosticsToolStripMenuItem.Size = New System.Drawing.Size(128, 22)
         Me.DiagnosticsToolStripMenuItem.Text = "Diagnostics"
         '
-        'Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem
+        'Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem
         '
-        Me.Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem.Name = "Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem"
-        Me.Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem.Size = New System.Drawing.Size(156, 22)
-        Me.Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem.Text = "Fresh Air Monitor"
+        Me.Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem.Name = "Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem"
+        Me.Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem.Size = New System.Drawing.Size(156, 22)
+        Me.Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem.Text = "Fresh Air Monitor"
         '
         'Help_Menus_File_Diagnostics_MotorStatusToolStripMenuItem
         '

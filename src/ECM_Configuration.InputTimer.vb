@@ -19,10 +19,9 @@ Partial Public Class ECM_Configuration
         ' 19 lies inside the 5 to 254 window, so the first valid 0x01 0x83 reply after start-up
         ' fetches all stored settings.
         timeOut = 19
-        ' Each array has 13 elements, indexes 0 to 12.
         lastValue(0) = New String(12) {}
         lastValue(1) = New String(12) {}
-        re5ult = 2
+        result = 2
         causeOfError = 255
         ' MaxValue marks that no offset is held.
         oldOffset = UInt16.MaxValue
@@ -36,12 +35,12 @@ Partial Public Class ECM_Configuration
     ''' also updates the connection diagrams and decides when stored settings are fetched again.
     ''' </summary>
     Private Sub InputTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputTimer.Tick
-        Dim model As Byte
-        Dim modelLetter As Byte
+        Dim auxLevel As Byte
+        Dim capacity As Byte
         Dim k As Byte
         Dim inputBytes() As Byte
-        Dim batteryLevelADdrGood As Integer
-        Dim batteryLevelAdrErr As Short
+        Dim modelNumber As Integer
+        Dim offset As Short
         Dim CRCadr As Byte
 
         ' While the port list is shown, ports are read only when the list has focus and no port
@@ -177,7 +176,7 @@ Partial Public Class ECM_Configuration
                             ' checked.
                             If inputBytes.Length >= 5 Then
                                 Try
-                                    CRCadr = window.getRxCRC(inputBytes, batteryLevelAdrErr)
+                                    CRCadr = window.getRxCRC(inputBytes, offset)
                                 Catch ex As Exception
                                     RightBad()
                                     lblErrorMessage.Visible = True
@@ -191,12 +190,12 @@ Partial Public Class ECM_Configuration
                                     ' The check is repeated only for buffers longer than 51 bytes
                                     ' whose offset leaves room for two bytes.
                                     If inputBytes.Length > (28 + 23) Then
-                                        If batteryLevelAdrErr + 1 < inputBytes.Length Then
-                                            CRCadr = window.getRxCRC(inputBytes, batteryLevelAdrErr)
+                                        If offset + 1 < inputBytes.Length Then
+                                            CRCadr = window.getRxCRC(inputBytes, offset)
 
                                         End If
                                     End If
-                                    MotorTalk(inputBytes, batteryLevelAdrErr)
+                                    MotorTalk(inputBytes, offset)
                                 ElseIf CRCadr = &HFE Then
                                     lblErrorMessage.Visible = True
                                     lblErrorMessage.Text = vbCrLf + vbLf + "No communication with motor"
@@ -208,8 +207,8 @@ Partial Public Class ECM_Configuration
                                     Try
                                         ' Both header bytes must lie inside the buffer, otherwise
                                         ' the reply is reported as a bad message.
-                                        If batteryLevelAdrErr + 1 < inputBytes.Length Then
-                                            If inputBytes(batteryLevelAdrErr) = &H1 And inputBytes(batteryLevelAdrErr + 1) = &H83 Then
+                                        If offset + 1 < inputBytes.Length Then
+                                            If inputBytes(offset) = &H1 And inputBytes(offset + 1) = &H83 Then
                                                 picSpinning.Visible = False
                                                 wrongComm = 0
                                                 foundComm = True
@@ -237,7 +236,7 @@ Partial Public Class ECM_Configuration
                                                 Dim model3 As Boolean = window.rx1(CRCadr, firstTime)
                                                 Try
 
-                                                    window.getModel(batteryLevelADdrGood, model, modelLetter)
+                                                    window.getModel(modelNumber, auxLevel, capacity)
 
                                                     setCommunication()
                                                 Catch ex As Exception
@@ -250,24 +249,24 @@ Partial Public Class ECM_Configuration
                                                     If CRCadr = 2 Then
                                                         ' Only the value Mod 4 selects the box. For example,
                                                         ' 6 selects box 2.
-                                                        drawBox(batteryLevelADdrGood Mod 4, model, modelLetter)
+                                                        drawBox(modelNumber Mod 4, auxLevel, capacity)
 
                                                         makeOutput()
 
-                                                        highlight(batteryLevelADdrGood)
+                                                        highlight(modelNumber)
                                                         acceptAsIs = 0
                                                     ElseIf CRCadr = 1 Then
                                                         ' UInt16.MaxValue means no model, so the model boxes
                                                         ' are hidden instead of drawn.
-                                                        If batteryLevelADdrGood < UInt16.MaxValue Then
-                                                            drawBox(batteryLevelADdrGood Mod 4, model, modelLetter)
+                                                        If modelNumber < UInt16.MaxValue Then
+                                                            drawBox(modelNumber Mod 4, auxLevel, capacity)
                                                         Else
                                                             hideModels()
                                                         End If
 
                                                         makeOutput()
-                                                        If batteryLevelADdrGood < UInt16.MaxValue Then
-                                                            highlight(batteryLevelADdrGood)
+                                                        If modelNumber < UInt16.MaxValue Then
+                                                            highlight(modelNumber)
                                                             acceptAsIs = 0
                                                         Else
                                                             acceptAsIs = 255
@@ -390,7 +389,7 @@ Partial Public Class ECM_Configuration
                                                 Else
                                                     timeOut = timeOut
                                                 End If
-                                            ElseIf inputBytes(batteryLevelAdrErr) = &H1 And inputBytes(batteryLevelAdrErr + 1) = &H84 Then
+                                            ElseIf inputBytes(offset) = &H1 And inputBytes(offset + 1) = &H84 Then
                                                 picSpinning.Visible = False
                                                 wrongComm = 0
                                                 foundComm = True
@@ -425,9 +424,9 @@ Partial Public Class ECM_Configuration
                                     If acceptAsIs > 18 Then
                                         acceptAsIs = acceptAsIs
                                     End If
-                                    ' A zero re5ult cancels a pending settings fetch.
+                                    ' A zero result cancels a pending settings fetch.
                                     If timeOut > 0 And timeOut < 255 Then
-                                        If re5ult = 0 Then
+                                        If result = 0 Then
                                             timeOut = 255
                                         End If
                                     End If
@@ -435,7 +434,7 @@ Partial Public Class ECM_Configuration
                                     Try
                                         ' Data did arrive, so the port stays selected even though
                                         ' the checksum failed.
-                                        BadChecksum(inputBytes, batteryLevelAdrErr)
+                                        BadChecksum(inputBytes, offset)
                                         AcceptNewData()
                                         picSpinning.Visible = False
                                         foundComm = True

@@ -8,7 +8,7 @@ Partial Public Class ECM_Configuration
         Dim words As String()
         Dim model As String
         Dim settings As Double()
-        Dim corrupt_file_memmo As Boolean
+        Dim modelMatches As Boolean
 
         ' Cancel or closing the dialog leaves every field unchanged.
         ret_val = dlgOpen.ShowDialog()                      'open dialog asks for place to open data file
@@ -35,8 +35,8 @@ Partial Public Class ECM_Configuration
             ' is reported as damaged. A False result is treated as a mismatch: nothing is loaded
             ' and only the message is shown.
             Try
-            corrupt_file_memmo = window.setModel(Convert.ToByte(words(1)), Convert.ToByte(words(2))) 'sets properties and model number
-            If Not corrupt_file_memmo Then                                                           'if model and data attached are not the same the program wont honor script. ' error check
+            modelMatches = window.setModel(Convert.ToByte(words(1)), Convert.ToByte(words(2))) 'sets properties and model number
+            If Not modelMatches Then                                                           'if model and data attached are not the same the program wont honor script. ' error check
                 ' Builds the model name only for the message. Field 1 = 255 means no name;
                 ' otherwise field 1 mod 4 picks the family, and for remainders 2 and 3 field 2
                 ' refines it (255 gives no name, 0 gives 3642 or 4860, anything else 3036).
@@ -274,7 +274,7 @@ Partial Public Class ECM_Configuration
         File.Focus()                        'gives file focus
     End Sub
 
-    Private Sub Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem.Click
+    Private Sub Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem.Click
         Fresh_Air_Monitor.Show()            'shows Fresh air monitor menu
         Fresh_Air_Monitor.Focus()           'gives focus to fresh air monitor
     End Sub

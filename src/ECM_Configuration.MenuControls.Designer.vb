@@ -39,7 +39,7 @@ Partial Class ECM_Configuration
     Friend WithEvents Help_Menus_FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Help_Menus_OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DiagnosticsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Help_Menus_Diagonstics_FreshAirMonitorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Help_Menus_Diagnostics_FreshAirMonitorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Help_Menus_ServiceLoggerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Help_Menus_File_Diagnostics_MotorStatusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OverviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -334,9 +334,9 @@ Partial Public Class ECM_Configuration
             If dialogBoxResult = Windows.Forms.DialogResult.OK Then
                 Dim Result As String = Comm1.CommPort
                 Dim UnitModel As String = "0"
-                Dim UnitVariant As String = "0"
-                Dim UnitManufacture As String = "0"
-                Call window.getModel(UnitModel, UnitVariant, UnitManufacture)
+                Dim UnitAux As String = "0"
+                Dim UnitCapacity As String = "0"
+                Call window.getModel(UnitModel, UnitAux, UnitCapacity)
                 ' The string is compared as a number, so a model that is not numeric throws and
                 ' the save is abandoned. A model of 65535 is saved as 0.
                 If UnitModel = 65535 Then
@@ -344,8 +344,8 @@ Partial Public Class ECM_Configuration
                 End If
                 ' The file is one space-separated line: port, model, variant, six requested flows,
                 ' six limits, fresh-air flow, fresh-air percent, period and duration.
-                ' UnitManufacture is not written.
-                Result = Result & " " & UnitModel & " " & UnitVariant
+                ' UnitCapacity is not written.
+                Result = Result & " " & UnitModel & " " & UnitAux
                 If IPEnglishToolStripMenuItem.Checked = True Then
                     ' Flows are always saved in CFM. English text is written as shown, and metric
                     ' values are converted back and rounded to whole CFM.

@@ -4,7 +4,7 @@ Public NotInheritable Class Generic
 	''' Centering uses the outer Me.Width, frame included. For example, a width of 430 gives 215 -
 	''' 37.5 = 177.5, which rounds to 178.
 	''' </summary>
-	Private Sub AboutBox4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub Generic_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 		Dim applicationTitle As String
 		If My.Application.Info.Title <> "" Then

@@ -1,7 +1,6 @@
 ''' <summary>
 ''' Watch owns one private Dashboard and forwards every call to it, adding text checks, message
-''' layout and screen colours. Methods without an As clause return Object, so callers receive boxed
-''' values.
+''' layout and screen colours.
 ''' </summary>
 Public Class Watch
 
@@ -407,7 +406,7 @@ Public Class Watch
 
     End Function
 
-    Public Function getActualActualSpeed()
+    Public Function getActualSpeed()
 
         Return telemetry.getActualSpeed()
 
@@ -854,7 +853,7 @@ Public Class Watch
                     End Try
                     'determine occupants and min air based on occupation
                     Try
-                        tempByte = telemetry.calculateMininumAirflowFromBedroom(value, result)
+                        tempByte = telemetry.calculateMinimumAirflowFromBedroom(value, result)
                     Catch ex As Exception
                         value = telemetry.calculateBedroom
                     End Try
@@ -900,7 +899,7 @@ Public Class Watch
                             End If
                             ' When the requested percent is 0 or result is empty, this leaves the
                             ' blower alone and returns "".
-                            exceedsCapacity = IsNeededMoreThanMinimum1(result)
+                            exceedsCapacity = IsNeededMoreThanMinimum(result)
                         Catch ex As Exception
                             tempByte = tempByte
                         End Try
@@ -923,11 +922,11 @@ Public Class Watch
                     Else
                         Try
                             tempByte = telemetry.setRequestedBedroom(value)
-                            tempByte = telemetry.calculateMininumAirflowFromBedroom(value, result)
+                            tempByte = telemetry.calculateMinimumAirflowFromBedroom(value, result)
                             If Not result.IndexOf(".") = -1 Then
                                 result = result.Substring(0, result.IndexOf("."))
                             End If
-                            IsNeededMoreThanMinimum1(result)
+                            IsNeededMoreThanMinimum(result)
                         Catch ex As Exception
                             value = telemetry.calculateBedroom
                         End Try
@@ -936,7 +935,7 @@ Public Class Watch
                             If Not result.IndexOf(".") = -1 Then
                                 result = result.Substring(0, result.IndexOf("."))
                             End If
-                            IsNeededMoreThanMinimum1(result)
+                            IsNeededMoreThanMinimum(result)
                         Catch ex As Exception
                             tempByte = tempByte
                         End Try
@@ -989,7 +988,7 @@ Public Class Watch
                     End Try
                     'determine occupants and min air based on occupation
                     Try
-                        tempByte = telemetry.calculateMininumAirflowFromOccupants(value, result)
+                        tempByte = telemetry.calculateMinimumAirflowFromOccupants(value, result)
                     Catch ex As Exception
                         value = telemetry.calculateOccupants
                     End Try
@@ -1031,7 +1030,7 @@ Public Class Watch
 
                         Try
                             'determine if needed airflow is above minimum airflow.  If so then change blower flow rate.  does not turn on EAC
-                            exceedsCapacity = IsNeededMoreThanMinimum1(result)
+                            exceedsCapacity = IsNeededMoreThanMinimum(result)
                         Catch ex As Exception
                             tempByte = tempByte
                         End Try
@@ -1058,8 +1057,8 @@ Public Class Watch
                             If Not result.IndexOf(".") = -1 Then
                                 result = result.Substring(0, result.IndexOf("."))
                             End If
-                            IsNeededMoreThanMinimum1(result)
-                            tempByte = telemetry.calculateMininumAirflowFromOccupants(value, result)
+                            IsNeededMoreThanMinimum(result)
+                            tempByte = telemetry.calculateMinimumAirflowFromOccupants(value, result)
 
                         Catch ex As Exception
                             value = telemetry.calculateOccupantsWithoutPercent
@@ -1069,7 +1068,7 @@ Public Class Watch
                             If Not result.IndexOf(".") = -1 Then
                                 result = result.Substring(0, result.IndexOf("."))
                             End If
-                            IsNeededMoreThanMinimum1(result)
+                            IsNeededMoreThanMinimum(result)
                         Catch ex As Exception
                             tempByte = tempByte
                         End Try
@@ -1133,7 +1132,7 @@ Public Class Watch
                         'get occupancy from given number of SquareFeet
                         tempByte = telemetry.setRequestedSquareFeet(value)
                         'look at stationary point
-                        tempByte = telemetry.calculateMininumAirflowFromSquareFeet(value)
+                        tempByte = telemetry.calculateMinimumAirflowFromSquareFeet(value)
                     Catch ex As Exception
                         value = telemetry.calculateSquareFeet
                     End Try
@@ -1141,7 +1140,7 @@ Public Class Watch
                     ' lookup without percent.
                     Try
                         'Lookup stationary point, without PV
-                        tempByte = telemetry.calculateMininumAirflowFromSquareFeetWithoutPercent(value)
+                        tempByte = telemetry.calculateMinimumAirflowFromSquareFeetWithoutPercent(value)
                     Catch ex As Exception
                         value = telemetry.calculateSquareFeet
                     End Try
@@ -1179,7 +1178,7 @@ Public Class Watch
                             If Not result.IndexOf(".") = -1 Then
                                 result = result.Substring(0, result.IndexOf("."))
                             End If
-                            exceedsCapacity = IsNeededMoreThanMinimum1(result)
+                            exceedsCapacity = IsNeededMoreThanMinimum(result)
                             value = telemetry.calculateSquareFeetWithoutPercent
 
                             If value = "0" Then
@@ -1198,7 +1197,7 @@ Public Class Watch
                             'set the requested value knowing that it is not empty, the minus sing, or a decimal point - decimal point in the first position before floating point is represented so it is allowed
                             tempByte = telemetry.setRequestedSquareFeet(value)
                             'look at stationary point
-                            tempByte = telemetry.calculateMininumAirflowFromSquareFeet(value)
+                            tempByte = telemetry.calculateMinimumAirflowFromSquareFeet(value)
 
 
                         Catch ex As Exception
@@ -1206,7 +1205,7 @@ Public Class Watch
                         End Try
                         Try
                             'Lookup stationary point, without PV
-                            tempByte = telemetry.calculateMininumAirflowFromSquareFeetWithoutPercent(value)
+                            tempByte = telemetry.calculateMinimumAirflowFromSquareFeetWithoutPercent(value)
                         Catch ex As Exception
                             value = telemetry.calculateSquareFeet
                         End Try
@@ -1215,7 +1214,7 @@ Public Class Watch
                             If Not result.IndexOf(".") = -1 Then
                                 result = result.Substring(0, result.IndexOf("."))
                             End If
-                            IsNeededMoreThanMinimum1(result)
+                            IsNeededMoreThanMinimum(result)
                         Catch ex As Exception
                             tempByte = tempByte
                         End Try
@@ -1698,14 +1697,14 @@ Public Class Watch
     ''' <summary>
     ''' Returns what setBlowerFlowRate returns, or "" when nothing was sent.
     ''' </summary>
-    Private Function IsNeededMoreThanMinimum1(ByVal result As String)
+    Private Function IsNeededMoreThanMinimum(ByVal result As String)
 
         Dim returnValue As String
         'needs to detect the fact that result is 0 when percent is 0
-        Dim EAC As Byte = telemetry.getRequestedPercent
+        Dim percent As Byte = telemetry.getRequestedPercent
         Dim temp As String
-        'abs(EAC) - 0 means that percent is 0.  Result will continue to be 0
-        If EAC > 0 And result <> "" Then
+        'percent 0 means that result will continue to be 0
+        If percent > 0 And result <> "" Then
             temp = result
 
             ' For example, result "120" with needed 100 sends 120, and with needed 150 sends 150.

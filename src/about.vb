@@ -1,5 +1,5 @@
 Public NotInheritable Class About
-    Private Sub AboutBox2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub About_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim Title = If(My.Application.Info.Title <> "", My.Application.Info.Title,
             System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName))
     End Sub

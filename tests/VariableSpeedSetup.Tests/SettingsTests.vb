@@ -86,7 +86,7 @@ Public Class SettingsTests
     Public Sub MinimumAirflowAndSquareFeetRules()
         Dim rules As New Dashboard()
         rules.setRequestedBedroom(3)
-        rules.calculateMininumAirflowFromSquareFeetWithoutPercent(10000)
+        rules.calculateMinimumAirflowFromSquareFeetWithoutPercent(10000)
         Assert.Equal(129.5, CDbl(rules.getMinimumAirflow()))
         rules.setRequestedPercent(50)
         Assert.Equal(3500, CInt(rules.calculateSquareFeet()))
