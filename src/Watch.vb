@@ -213,44 +213,43 @@ Public Class Watch
 
     Public Sub setManual(ByVal g As Boolean, ByVal y1 As Boolean, ByVal y2 As Boolean, ByVal w1 As Boolean, ByVal w2 As Boolean, ByVal e As Boolean, ByVal ASHRAE As Boolean, ByVal aircycle As Boolean, ByVal eac As Boolean, ByVal comfort As Boolean, ByVal saver As Boolean)
 
-        Dim tempByte As UShort
+        Dim manual As UShort
 
-        ' Convert.ToByte(True) is 1, so each flag adds either 0 or its bit weight. tempByte is a
-        ' UShort, so the &HFF00 high byte fits.
-        tempByte = Convert.ToByte(eac)
+        ' Convert.ToByte(True) is 1, so each flag adds either 0 or its bit weight.
+        manual = Convert.ToByte(eac)
 
         ' Bit 1 (value 2) is set only for ASHRAE without air cycle. With neither mode, &HFF00
         ' fills the high byte. With air cycle on, only the EAC bit sits below bit 2.
         If Not aircycle And ASHRAE Then
-            tempByte += 2
+            manual += 2
         ElseIf Not aircycle And Not ASHRAE Then
-            tempByte += &HFF00
+            manual += &HFF00
         Else
-            tempByte = tempByte
+            manual = manual
         End If
 
         ' The remaining inputs take bits 2 to 7: e 4, w2 8, w1 16, y2 32, y1 64, g 128. For
         ' example, g and y1 with ASHRAE, no air cycle and no EAC give 128 + 64 + 2 = 194 (&HC2); g
         ' alone with neither mode gives &HFF80.
-        tempByte += Convert.ToByte(e) * 4
-        tempByte += Convert.ToByte(w2) * 8
-        tempByte += Convert.ToByte(w1) * 16
-        tempByte += Convert.ToByte(y2) * 32
-        tempByte += Convert.ToByte(y1) * 64
-        tempByte += Convert.ToByte(g) * 128
+        manual += Convert.ToByte(e) * 4
+        manual += Convert.ToByte(w2) * 8
+        manual += Convert.ToByte(w1) * 16
+        manual += Convert.ToByte(y2) * 32
+        manual += Convert.ToByte(y1) * 64
+        manual += Convert.ToByte(g) * 128
 
-        If (tempByte And &HFC) <> 0 Then
-            tempByte = tempByte
-        ElseIf (tempByte And &H3) <> 0 Then
+        If (manual And &HFC) <> 0 Then
+            manual = manual
+        ElseIf (manual And &H3) <> 0 Then
 
-            If tempByte > 255 Then
-                tempByte = tempByte
+            If manual > 255 Then
+                manual = manual
             Else
-                tempByte = tempByte
+                manual = manual
             End If
         End If
 
-        telemetry.setManual(tempByte)
+        telemetry.setManual(manual)
 
     End Sub
 
