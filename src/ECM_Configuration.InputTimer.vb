@@ -233,7 +233,7 @@ Partial Public Class ECM_Configuration
                                                 If acceptAsIs >= 25 Then
                                                     firstTime = True
                                                 End If
-                                                Dim model3 As Boolean = window.rx1(CRCadr, firstTime)
+                                                window.rx1(CRCadr, firstTime)
                                                 Try
 
                                                     window.getModel(modelNumber, auxLevel, capacity)
