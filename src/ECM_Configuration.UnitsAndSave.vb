@@ -342,7 +342,7 @@ Partial Public Class ECM_Configuration
                 If UnitModel = 65535 Then
                     UnitModel = 0
                 End If
-                ' The file is one space-separated line: port, model, variant, six requested flows,
+                ' The file is one space-separated line: port, model, aux, six requested flows,
                 ' six limits, fresh-air flow, fresh-air percent, period and duration.
                 ' UnitCapacity is not written.
                 Result = Result & " " & UnitModel & " " & UnitAux
